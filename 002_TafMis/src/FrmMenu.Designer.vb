@@ -1,0 +1,57 @@
+Partial Class FrmMenu
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents PannelloTableLayoutPanel As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents MenuToolStrip As System.Windows.Forms.ToolStrip
+    Friend WithEvents ComProvToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents OpzioniToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents toolStripSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TSBEsci As System.Windows.Forms.ToolStripButton
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents RecordToolStripStatusLabel As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents PrintDialog1 As System.Windows.Forms.PrintDialog
+    Friend WithEvents StampaToolStripButton As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents TSMIAnteprima As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AnteprimaPFToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AnteprimaMisurateToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSMIStampa As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StampaPFToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StampeMisurateToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ImpostaPaginaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EspoDXFToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents toolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents InfoToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents UtenteToolStripLabel As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents SpazioToolStripStatusLabel As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents NotaToolStripStatusLabel As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents TafMisTabControl As System.Windows.Forms.TabControl
+    Friend WithEvents TAFTabPage As System.Windows.Forms.TabPage
+    Friend WithEvents ElencoTAFDataGridView As System.Windows.Forms.DataGridView
+    Friend WithEvents GestPFToolStrip As System.Windows.Forms.ToolStrip
+    Friend WithEvents ProvinciaToolStripLabel As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ComuneToolStripLabel As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ComuneToolStripComboBox As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents CodiceComuneToolStripComboBox As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents FiltroToolStripLabel As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents SelezioneRicercaToolStripComboBox As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents ConfermaToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents MisurateTabPage As System.Windows.Forms.TabPage
+    Friend WithEvents MisurateToolStrip As System.Windows.Forms.ToolStrip
+    Friend WithEvents DistanzaToolStripLabel As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents DistRilToolStripTextBox As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents NumPFToolStripStatusLabel As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents RicercaMisurateToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ElencoMisPFDataGridView As System.Windows.Forms.DataGridView
+    Friend WithEvents DeselezionaToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents CalcolaTollToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ZonaToolStripComboBox As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents PulisceTabMisToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents DataAggToolStripLabel As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents DataAggTAFToolStripTextBox As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents DataAggMisToolStripLabel As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents DataAggMisToolStripTextBox As System.Windows.Forms.ToolStripTextBox
+End Class
