@@ -21,7 +21,7 @@ Public Class FrmAutoAggiornamento
 
     Private Sub AutoAggiornamento_Load(sender As Object, e As EventArgs) Handles Me.Load
         Text = String.Format(My.Application.Info.ProductName & " - Versione {0}", My.Application.Info.Version.ToString)
-        Dim urlversprog = "https://downloads.example/TafMis/Versione.txt"
+        Dim urlversprog = My.Settings.IndirizzoDownload & "/Versione.txt"
         Dim verEXE, verUPDATE, hashDXF, hashLINKTM As String
         Try
             Dim wClient As New WebClient
@@ -94,10 +94,10 @@ Public Class FrmAutoAggiornamento
         AggiornamentoUpdate = New WebClient
         AggiornamentoLinkTM = New WebClient
 
-        Dim linkEXE As String = "https://downloads.example/TafMis/TafMis.exe"
-        Dim linkDXF As String = "https://downloads.example/TafMis/BasePF.dxf"
-        Dim linkUpdate As String = "https://downloads.example/TafMis/Update.exe"
-        Dim LinkLinkTM As String = "https://downloads.example/TafMis/Link_Catastali_Provincie.dat"
+        Dim linkEXE As String = My.Settings.IndirizzoDownload & "/TafMis.exe"
+        Dim linkDXF As String = My.Settings.IndirizzoDownload & "/BasePF.dxf"
+        Dim linkUpdate As String = My.Settings.IndirizzoDownload & "/Update.exe"
+        Dim LinkLinkTM As String = My.Settings.IndirizzoDownload & "/Link_Catastali_Provincie.dat"
         Dim DirAggiornamento As String = Application.StartupPath & "\" & "Update"
         System.IO.Directory.CreateDirectory(DirAggiornamento)
 

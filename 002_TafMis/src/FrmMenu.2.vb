@@ -43,6 +43,9 @@ Partial Public Class FrmMenu
 
     Public Sub New()
         InitializeComponent()
+        mFrmPreferenze = New FrmPreferenze
+        mFrmTolleranza = New FrmTolleranza
+        mFrmProvComuni = New FrmProvComuni
     End Sub
 
     'Form esegue l'override del metodo Dispose per pulire l'elenco dei componenti.

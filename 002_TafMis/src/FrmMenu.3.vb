@@ -44,62 +44,9 @@ Partial Public Class FrmMenu
         'ricostruisco nomefile e percorso del BasePF
         Dim BasePF As String
         Dim ScalaSimbolo As String = ""
-        ' The scale index sets the text height (ScalaSimbolo), the label offset unit (DimQuota)
-        ' and the name size (DimNome). Index 8 and any larger value fall into Case Else.
-        Select Case ScalaDxf
-            Case 0
-                ScalaSimbolo = "0.15"
-                DimQuota = 0.125
-                DimNome = 0.2
-            Case 1
-                ScalaSimbolo = "0.30"
-                DimQuota = 0.25
-                DimNome = 0.4
-            Case 2
-                ScalaSimbolo = "0.75"
-                DimQuota = 0.5
-                DimNome = 1
-            Case 3
-                ScalaSimbolo = "1.5"
-                DimQuota = 1
-                DimNome = 1.5
-            Case 4
-                ScalaSimbolo = "3"
-                DimQuota = 2
-                DimNome = 3
-            Case 5
-                ScalaSimbolo = "6"
-                DimQuota = 4
-                DimNome = 6
-            Case 6
-                ScalaSimbolo = "7.5"
-                DimQuota = 5
-                DimNome = 7.5
-            Case 7
-                ScalaSimbolo = "15"
-                DimQuota = 10
-                DimNome = 15
-            Case Else
-                ScalaSimbolo = "37.5"
-                DimQuota = 25
-                DimNome = 37.5
+        DimensioniDXF(ScalaDxf, ScalaSimbolo, DimQuota, DimNome)
 
-        End Select
-
-        ' A slash in the zone name would be taken as a folder separator in the file name, so it
-        ' becomes a dash.
-        Zona = Replace(ComuneToolStripComboBox.ComboBox.SelectedItem(1), "/", "-")
-        CodComune = CodiceComuneToolStripComboBox.ComboBox.SelectedItem(4)
-        Provincia = StrConv(ProvincieToolStripComboBox.ComboBox.SelectedItem(1), VbStrConv.ProperCase)
-
-        ' The whole-province entry names the file after the province instead of zone and commune
-        ' code.
-        If Zona = "Intera provincia" Then
-            NomeFilem = String.Format("Provincia_{0}.dxf", Provincia)
-        Else
-            NomeFilem = String.Format("{0}-{1}.dxf", Zona, CodComune)
-            NomeFilem = Replace(NomeFilem, " ", "_")
-        End If
+        NomeFilem = NomeFileEsportazione("dxf")
 
         BasePF = String.Format("{0}\BasePF.dxf", Application.StartupPath)
 
@@ -347,6 +294,74 @@ Partial Public Class FrmMenu
 
 
     End Sub
+
+    ''' <summary>
+    ''' Sizes of the DXF texts for the scale index chosen in TSCScalaDXF, CbBScala or the preferences.
+    ''' </summary>
+    Private Sub DimensioniDXF(ScalaDxf As Integer, ByRef ScalaSimbolo As String, ByRef DimQuota As Single, ByRef DimNome As Single)
+        ' The scale index sets the text height (ScalaSimbolo), the label offset unit (DimQuota)
+        ' and the name size (DimNome). Index 8 and any larger value fall into Case Else.
+        Select Case ScalaDxf
+            Case 0
+                ScalaSimbolo = "0.15"
+                DimQuota = 0.125
+                DimNome = 0.2
+            Case 1
+                ScalaSimbolo = "0.30"
+                DimQuota = 0.25
+                DimNome = 0.4
+            Case 2
+                ScalaSimbolo = "0.75"
+                DimQuota = 0.5
+                DimNome = 1
+            Case 3
+                ScalaSimbolo = "1.5"
+                DimQuota = 1
+                DimNome = 1.5
+            Case 4
+                ScalaSimbolo = "3"
+                DimQuota = 2
+                DimNome = 3
+            Case 5
+                ScalaSimbolo = "6"
+                DimQuota = 4
+                DimNome = 6
+            Case 6
+                ScalaSimbolo = "7.5"
+                DimQuota = 5
+                DimNome = 7.5
+            Case 7
+                ScalaSimbolo = "15"
+                DimQuota = 10
+                DimNome = 15
+            Case Else
+                ScalaSimbolo = "37.5"
+                DimQuota = 25
+                DimNome = 37.5
+        End Select
+    End Sub
+
+    ''' <summary>
+    ''' Name of an export of the listed points: zone and commune code, or the province.
+    ''' </summary>
+    Private Function NomeFileEsportazione(estensione As String) As String
+        Dim NomeFilem, CodComune, Provincia, Zona As String
+        ' A slash in the zone name would be taken as a folder separator in the file name, so it
+        ' becomes a dash.
+        Zona = Replace(ComuneToolStripComboBox.ComboBox.SelectedItem(1), "/", "-")
+        CodComune = CodiceComuneToolStripComboBox.ComboBox.SelectedItem(4)
+        Provincia = StrConv(ProvincieToolStripComboBox.ComboBox.SelectedItem(1), VbStrConv.ProperCase)
+
+        ' The whole-province entry names the file after the province instead of zone and commune
+        ' code.
+        If Zona = "Intera provincia" Then
+            NomeFilem = String.Format("Provincia_{0}.{1}", Provincia, estensione)
+        Else
+            NomeFilem = String.Format("{0}-{1}.{2}", Zona, CodComune, estensione)
+            NomeFilem = Replace(NomeFilem, " ", "_")
+        End If
+        Return NomeFilem
+    End Function
 
     Private Sub InfoToolStripButton_Click(sender As Object, e As EventArgs) Handles InfoToolStripButton.Click
         InformazioniBox.ShowDialog()

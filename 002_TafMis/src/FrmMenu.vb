@@ -46,4 +46,336 @@ Partial Public Class FrmMenu
     ''' </summary>
     Private tipolinea As String
     Private nummapp As String
+    Private Sub FrmMenu_Load(sender As Object, e As EventArgs) Handles Me.Load
+        With ProvincieToolStripComboBox.ComboBox
+            .DataSource = TabellaProvince()
+            .DisplayMember = "Provincia"
+            .SelectedIndex = -1
+        End With
+        SelezioneRicercaToolStripComboBox.Items.AddRange({"Tutti i PF", "Foglio", "Attendibilità planimetrica", "Attendibilità altimetrica", "Descrizione planimetrica", "Descrizione altimetrica", "Vista chilometrica"})
+        Using tolleranza As New FrmTolleranza
+            For Each zona In tolleranza.ZonaComboBox.Items
+                ZonaToolStripComboBox.Items.Add(zona)
+            Next
+        End Using
+        TSCScalaDXF.Items.AddRange(ScaleDXF)
+        CbBScala.Items.AddRange(ScaleDXF)
+        UtenteToolStripLabel.Text = Environment.UserName
+        AggiornaLinkToolStripStatusLabel.Visible = Not IO.File.Exists(dirApplicationData & "\Link_Catastali_Provincie.dat")
+        Aggiornaicone()
+    End Sub
+
+    Private Sub TSBEsci_Click(sender As Object, e As EventArgs) Handles TSBEsci.Click
+        Close()
+    End Sub
+
+    ''' <summary>
+    ''' Takes the province chosen in ProvincieToolStripComboBox, names its archives and lists its
+    ''' communes, then shows the archives' dates.
+    ''' </summary>
+    Public Sub PopolaComuni()
+        Dim provincia As DataRowView = ProvincieToolStripComboBox.ComboBox.SelectedItem
+        If provincia Is Nothing Then Exit Sub
+        SiglaP = provincia(0)
+        NomeP = provincia(1)
+        NomeReg = provincia(2)
+        NomeArchiviTAF(NomeP)
+        Aggiornaicone()
+        ComuneToolStripComboBox.ComboBox.DataSource = Nothing
+        CodiceComuneToolStripComboBox.ComboBox.DataSource = Nothing
+        If Not Catastotavolare(NomeP) Then
+            MessageBox.Show("La provincia di " & NomeP & " ha il catasto tavolare: non esiste l'archivio TAF", "Provincia", MessageBoxButtons.OK)
+            Exit Sub
+        End If
+        Dim comuni As DataTable = TabellaComuni()
+        For Each comune As DataRow In comuni.Select()
+            If comune("Sigla") <> SiglaP OrElse Not Catastotavolarecomuni(NomeP, comune("Codice")) Then comune.Delete()
+        Next
+        comuni.AcceptChanges()
+        Dim intera As DataRow = comuni.NewRow
+        intera("Sigla") = SiglaP
+        intera("Comune") = "Intera provincia"
+        intera("Codice") = ""
+        comuni.Rows.InsertAt(intera, 0)
+        ComuneToolStripComboBox.ComboBox.DataSource = comuni
+        ComuneToolStripComboBox.ComboBox.DisplayMember = "Comune"
+        CodiceComuneToolStripComboBox.ComboBox.DataSource = comuni
+        CodiceComuneToolStripComboBox.ComboBox.DisplayMember = "Codice"
+        MostraDateArchivi()
+    End Sub
+
+    ''' <summary>
+    ''' The dates of the province's TAF and Misurate archives are their file dates.
+    ''' </summary>
+    Private Sub MostraDateArchivi()
+        Dim Pref() As String = IO.File.ReadAllLines(dirApplicationData & "\Preferenze.tfm")
+        If Fileesiste(Pref(0), provfileTAF & ".TAF") Then
+            dataTAF = IO.File.GetLastWriteTime(Pref(0) & provfileTAF & ".TAF")
+            DataAggTAFToolStripTextBox.Text = dataTAF.ToShortDateString
+        Else
+            DataAggTAFToolStripTextBox.Text = "mancante"
+        End If
+        If Fileesiste(Pref(1), provfileMIS & ".mis") Then
+            dataMis = IO.File.GetLastWriteTime(Pref(1) & provfileMIS & ".mis")
+            DataAggMisToolStripTextBox.Text = dataMis.ToShortDateString
+        Else
+            DataAggMisToolStripTextBox.Text = "mancante"
+        End If
+    End Sub
+
+    Private Sub ConfermaToolStripButton_Click(sender As Object, e As EventArgs) Handles ConfermaToolStripButton.Click
+        ConfermaRicerca()
+    End Sub
+
+    ''' <summary>
+    ''' Lists the points of the chosen commune (or of the whole province) that the search mode of
+    ''' SelezioneRicercaToolStripComboBox keeps.
+    ''' </summary>
+    Public Sub ConfermaRicerca()
+        Dim comune As DataRowView = ComuneToolStripComboBox.ComboBox.SelectedItem
+        If comune Is Nothing Then
+            MessageBox.Show("Scegliere la provincia e il comune", "Ricerca PF", MessageBoxButtons.OK)
+            Exit Sub
+        End If
+        Dim Pref() As String = IO.File.ReadAllLines(dirApplicationData & "\Preferenze.tfm")
+        If Not Fileesiste(Pref(0), provfileTAF & ".TAF") Then
+            MessageBox.Show("L'archivio TAF della provincia di " & NomeP & " non è presente: scaricarlo con Scarica archivi", "Ricerca PF", MessageBoxButtons.OK)
+            Exit Sub
+        End If
+        Dim modo As Integer = SelezioneRicercaToolStripComboBox.SelectedIndex
+        Dim X, Y, Raggio As Double
+        If modo = 6 AndAlso Not (IsNumeric(CoordXToolStripText.Text) And IsNumeric(CoordYToolStripText.Text) And IsNumeric(LatoQToolStriptext.Text)) Then
+            MessageBox.Show("Inserire le coordinate del centro e il raggio", "Vista chilometrica", MessageBoxButtons.OK)
+            Exit Sub
+        ElseIf modo = 6 Then
+            X = CDbl(CoordXToolStripText.Text)
+            Y = CDbl(CoordYToolStripText.Text)
+            Raggio = CDbl(LatoQToolStriptext.Text)
+        End If
+        Dim inv = Globalization.CultureInfo.InvariantCulture
+        Dim righe As New List(Of Object())
+        For Each linea In IO.File.ReadAllLines(Pref(0) & provfileTAF & ".TAF")
+            Dim c() As String = linea.Split("|"c)
+            If c.Length < 16 OrElse (comune(1) <> "Intera provincia" AndAlso c(0) <> comune(4)) Then Continue For
+            Dim Nord As Double = Double.Parse(c(6), inv)
+            Dim Est As Double = Double.Parse(c(7), inv)
+            Dim Quota As Object = If(c(15).Trim = "", "", CObj(Double.Parse(c(15), inv)))
+            Dim riga() As Object = {c(0), c(1) & c(2), "PF" & c(3), Nord, Est, Quota, c(14), c(8), c(5), c(11), c(9) & "/" & c(10), c(12)}
+            Select Case modo
+                Case 1, 2, 3
+                    If CStr(riga({0, 1, 7, 6}(modo))) <> FiltriToolStripComboBox.Text Then Continue For
+                Case 4
+                    If InStr(c(5), StringaDescrizionePlaText.Text, CompareMethod.Text) = 0 Then Continue For
+                Case 5
+                    If InStr(c(13), StringaDescrizioneAltText.Text, CompareMethod.Text) = 0 Then Continue For
+                Case 6
+                    If Math.Sqrt((Nord - X) ^ 2 + (Est - Y) ^ 2) > Raggio Then Continue For
+            End Select
+            righe.Add(riga)
+        Next
+        ElencoTAFDataGridView.Rows.Clear()
+        For Each valori In righe
+            ElencoTAFDataGridView.Rows.Add(valori)
+        Next
+        TafMisTabControl.SelectTab(0)
+        TafMisTabControl_Selected(TafMisTabControl, New TabControlEventArgs(TAFTabPage, 0, TabControlAction.Selected))
+        PopolaToolstripLabels()
+    End Sub
+
+    ''' <summary>
+    ''' Puts the fields of the search mode on GestPFToolStrip, before ConfermaToolStripButton.
+    ''' </summary>
+    Private Sub SelezioneRicercaToolStripComboBox_SelectedIndexChanged(sender As Object, e As EventArgs) Handles SelezioneRicercaToolStripComboBox.SelectedIndexChanged
+        Dim tutti() As ToolStripItem = {FiltriToolStripComboBox, StringaDescrizionePlaText, StringaDescrizioneAltText, CoordXToolStripLabel, CoordXToolStripText, CoordYToolStripLabel, CoordYToolStripText, LatoQToolStripLabel, LatoQToolStriptext}
+        For Each campo In tutti
+            GestPFToolStrip.Items.Remove(campo)
+        Next
+        Dim campi() As ToolStripItem = {}
+        Dim modo As Integer = SelezioneRicercaToolStripComboBox.SelectedIndex
+        Select Case modo
+            Case 1, 2, 3
+                FiltriToolStripComboBox.Items.Clear()
+                For Each riga As DataGridViewRow In ElencoTAFDataGridView.Rows
+                    Dim valore As String = CStr(riga.Cells({0, 1, 7, 6}(modo)).Value)
+                    If Not FiltriToolStripComboBox.Items.Contains(valore) Then FiltriToolStripComboBox.Items.Add(valore)
+                Next
+                campi = {FiltriToolStripComboBox}
+            Case 4
+                campi = {StringaDescrizionePlaText}
+            Case 5
+                campi = {StringaDescrizioneAltText}
+            Case 6
+                campi = {CoordXToolStripLabel, CoordXToolStripText, CoordYToolStripLabel, CoordYToolStripText, LatoQToolStripLabel, LatoQToolStriptext}
+        End Select
+        For Each campo In campi.Reverse
+            GestPFToolStrip.Items.Insert(GestPFToolStrip.Items.IndexOf(ConfermaToolStripButton), campo)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Lists the archived measures of each pair of point keys, found in either order.
+    ''' </summary>
+    Public Sub RicercaMisurate(list As List(Of String))
+        Dim Pref() As String = IO.File.ReadAllLines(dirApplicationData & "\Preferenze.tfm")
+        ComuneMisToolStripTextBox.Text = ComuneToolStripComboBox.Text
+        If Not Fileesiste(Pref(1), provfileMIS & ".mis") Then
+            MessageBox.Show("L'archivio Misurate della provincia di " & NomeP & " non è presente: scaricarlo con Scarica archivi", "Ricerca misurate", MessageBoxButtons.OK)
+            Exit Sub
+        End If
+        Dim inv = Globalization.CultureInfo.InvariantCulture
+        For Each linea In IO.File.ReadAllLines(Pref(1) & provfileMIS & ".mis")
+            Dim c() As String = linea.Split("|"c)
+            If c.Length < 4 OrElse c(0).Length <> 37 Then Continue For
+            Dim PF1 As String = c(0).Substring(0, 18)
+            Dim PF2 As String = c(0).Substring(19, 18)
+            If list.Contains(PF1 & "-" & PF2) OrElse list.Contains(PF2 & "-" & PF1) Then
+                ElencoMisPFDataGridView.Rows.Add(NomePuntoMisurato(PF1), NomePuntoMisurato(PF2), Double.Parse(c(1), inv), Double.Parse(c(2), inv), c(3))
+            End If
+        Next
+        TafMisTabControl_SelectedIndexChanged(TafMisTabControl, EventArgs.Empty)
+        If ElencoMisPFDataGridView.Rows.Count = 0 Then
+            MessageBox.Show("Nessuna distanza misurata tra i PF selezionati", "Ricerca misurate", MessageBoxButtons.OK)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The 18-character key of RicercaMisurateToolStripButton_Click named as EspoDXF names a point.
+    ''' </summary>
+    Private Function NomePuntoMisurato(chiave As String) As String
+        Dim allegato As String = Replace(chiave.Substring(11, 1), " ", "0")
+        Return "PF" & CInt(chiave.Substring(12, 6)).ToString("00") & "/" & CInt(chiave.Substring(5, 6)).ToString("000") & allegato & "/" & chiave.Substring(0, 5).Trim
+    End Function
+
+    Private Sub CalcolaTollToolStripButton_Click(sender As Object, e As EventArgs) Handles CalcolaTollToolStripButton.Click
+        If DistRilToolStripTextBox.Text = "" Then
+            MessageBox.Show("Inserire nei rispettivi campi le distanze richieste", "Distanze non valide", MessageBoxButtons.OK)
+            DistRilToolStripTextBox.Focus()
+            Exit Sub
+        End If
+        Dim DistanzaRilevata As Decimal = DistRilToolStripTextBox.Text
+        Dim Tolleranza As Decimal = FrmTolleranza.CalcolaTolleranza(ZonaToolStripComboBox.SelectedIndex, DistanzaRilevata)
+        For Each riga As DataGridViewRow In ElencoMisPFDataGridView.Rows
+            Dim Differenza As Decimal = Math.Abs(DistanzaRilevata - CDec(riga.Cells(2).Value))
+            riga.Cells(5).Value = FormatNumber(Differenza, 2, TriState.True, TriState.False, TriState.True)
+            riga.Cells(6).Value = If(Differenza <= Tolleranza, "Rientra nella tolleranza", "Fuori tolleranza")
+        Next
+    End Sub
+
+    Private Sub DistRilToolStripTextBox_KeyPress(sender As Object, e As KeyPressEventArgs) Handles DistRilToolStripTextBox.KeyPress
+        If Not Char.IsDigit(e.KeyChar) And Not Char.IsControl(e.KeyChar) And e.KeyChar <> "." Then
+            e.Handled = True
+        ElseIf e.KeyChar = "." Then
+            e.KeyChar = ","
+        End If
+    End Sub
+
+    Private Sub DistRilToolStripTextBox_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles DistRilToolStripTextBox.Validating
+        If DistRilToolStripTextBox.Text <> "" Then
+            DistRilToolStripTextBox.Text = FormatNumber(DistRilToolStripTextBox.Text, 3, TriState.UseDefault, TriState.UseDefault, TriState.True)
+        End If
+    End Sub
+
+    Private Sub PulisceTabMisToolStripButton_Click(sender As Object, e As EventArgs) Handles PulisceTabMisToolStripButton.Click
+        ElencoMisPFDataGridView.Rows.Clear()
+        DistRilToolStripTextBox.Enabled = False
+        ZonaToolStripComboBox.Enabled = False
+        CalcolaTollToolStripButton.Enabled = False
+        TafMisTabControl_SelectedIndexChanged(TafMisTabControl, EventArgs.Empty)
+    End Sub
+
+    Private Sub TafMisTabControl_SelectedIndexChanged(sender As Object, e As EventArgs) Handles TafMisTabControl.SelectedIndexChanged
+        AnteprimaMisurateToolStripMenuItem.Enabled = ElencoMisPFDataGridView.Rows.Count > 0
+        StampeMisurateToolStripMenuItem.Enabled = ElencoMisPFDataGridView.Rows.Count > 0
+    End Sub
+
+    Private Sub CalcoloTolleranzaToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CalcoloTolleranzaToolStripMenuItem.Click
+        mFrmTolleranza.ShowDialog()
+    End Sub
+
+    Private Sub DistPFToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DistPFToolStripMenuItem.Click
+        If mFrmDistPF Is Nothing OrElse mFrmDistPF.IsDisposed Then mFrmDistPF = New FrmDistPF(Me)
+        mFrmDistPF.Show()
+        mFrmDistPF.Activate()
+    End Sub
+
+    Private Sub TSBImportaMono_Click(sender As Object, e As EventArgs) Handles TSBImportaMono.Click
+        TSBImportaMonografia()
+    End Sub
+
+    ''' <summary>
+    ''' Loads the monograph page of the current point (Preferenze line 6) into a WebBrowser, whose
+    ''' DocumentCompleted saves and opens the monograph.
+    ''' </summary>
+    Public Sub TSBImportaMonografia()
+        If ElencoTAFDataGridView.CurrentRow Is Nothing Then
+            MessageBox.Show("Selezionare un PF dell'elenco", "Download monografia PF", MessageBoxButtons.OK)
+            Exit Sub
+        End If
+        Dim Pref() As String = IO.File.ReadAllLines(dirApplicationData & "\Preferenze.tfm")
+        Dim riga As DataGridViewRow = ElencoTAFDataGridView.CurrentRow
+        Dim wb As New WebBrowser With {.ScriptErrorsSuppressed = True}
+        AddHandler wb.DocumentCompleted, AddressOf Wb_DocumentCompleted
+        wb.Navigate(String.Format(Pref(6), riga.Cells(0).Value, riga.Cells(1).Value, riga.Cells(2).Value.ToString.Substring(2, 2)))
+    End Sub
+
+    Private Sub AggiornaToolStripButton1_Click(sender As Object, e As EventArgs) Handles AggiornaToolStripButton1.Click
+        If ProvincieToolStripComboBox.ComboBox.SelectedItem Is Nothing Then
+            MessageBox.Show("Scegliere la provincia di cui scaricare gli archivi", "Download archivi", MessageBoxButtons.OK)
+            Exit Sub
+        End If
+        frmChiamante = "M"
+        PopolaComuni()
+        Using importa As New FrmImporta
+            importa.ShowDialog()
+        End Using
+        MostraDateArchivi()
+    End Sub
+
+    ''' <summary>
+    ''' Copies the province's TAF archive and its Misurate archive (as .dis) into the Pregeo folder.
+    ''' </summary>
+    Private Sub AggiornaArchiviPregeoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AggiornaArchiviPregeoToolStripMenuItem.Click
+        Dim Pref() As String = IO.File.ReadAllLines(dirApplicationData & "\Preferenze.tfm")
+        If Pref(2) = "" OrElse Not IO.Directory.Exists(Pref(2)) Then
+            MessageBox.Show("Cartella degli archivi Pregeo non configurata", "Archivi Pregeo", MessageBoxButtons.OK)
+        ElseIf NomeP = "" OrElse Not Fileesiste(Pref(0), provfileTAF & ".TAF") OrElse Not Fileesiste(Pref(1), provfileMIS & ".mis") Then
+            MessageBox.Show("Scegliere una provincia di cui siano presenti gli archivi TAF e Misurate", "Archivi Pregeo", MessageBoxButtons.OK)
+        Else
+            Cancella_File(Pref(2))
+            IO.File.Copy(Pref(0) & provfileTAF & ".TAF", Pref(2) & provfileTAF & ".taf")
+            IO.File.Copy(Pref(1) & provfileMIS & ".mis", Pref(2) & provfileMIS & ".dis")
+            MessageBox.Show("Archivi Pregeo della provincia di " & NomeP & " aggiornati", "Archivi Pregeo", MessageBoxButtons.OK)
+        End If
+    End Sub
+
+    Private Sub ConfigurazionePregeoconfigToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ConfigurazionePregeoconfigToolStripMenuItem.Click
+        Dim Pref() As String = IO.File.ReadAllLines(dirApplicationData & "\Preferenze.tfm")
+        Using cartella As New FolderBrowserDialog With {.Description = "Cartella degli archivi Pregeo", .SelectedPath = Pref(2)}
+            If cartella.ShowDialog() = DialogResult.OK Then
+                Pref(2) = cartella.SelectedPath
+                If Not Pref(2).EndsWith(IO.Path.DirectorySeparatorChar) Then Pref(2) &= IO.Path.DirectorySeparatorChar
+                IO.File.WriteAllLines(dirApplicationData & "\Preferenze.tfm", Pref)
+            End If
+        End Using
+    End Sub
+
+    Private Sub OpzioniToolStripButton_Click(sender As Object, e As EventArgs) Handles OpzioniToolStripButton.Click, UtenteToolStripLabel.Click
+        mFrmPreferenze.ShowDialog()
+    End Sub
+
+    Private Sub ComProvToolStripButton_Click(sender As Object, e As EventArgs) Handles ComProvToolStripButton.Click
+        mFrmProvComuni.ShowDialog()
+    End Sub
+
+    ''' <summary>
+    ''' Starts Update.exe from the program's folder; the missing Link_Catastali_Provincie.dat is
+    ''' fetched the same way.
+    ''' </summary>
+    Private Sub AggiornaToolStripButton_Click(sender As Object, e As EventArgs) Handles AggiornaToolStripButton.Click, AggiornaLinkToolStripStatusLabel.Click
+        Try
+            Process.Start(dirApplicationData & "\Update.exe")
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
 End Class

@@ -21,59 +21,16 @@ Public Class FrmTolleranza
             DistanzaMisurata = DistMisurataTextBox.Text
             Differenza = Math.Abs(DistanzaRilevata - DistanzaMisurata)
 
-            Select Case ZonaComboBox.SelectedIndex
-                Case 0
-                    If DistanzaRilevata > 300 Then
-                        Tolleranza = 0.45
-                    Else
-                        ' Tolerance grows with the surveyed distance, e.g. d = 200 m gives 0.05 +
-                        ' 0.0013 × 200 = 0.31 m. Above 300 m it is fixed at 0.45 m, while the
-                        ' formula at exactly 300 m gives 0.44 m.
-                        Tolleranza = 0.05 + 0.0013 * (Convert.ToDouble(DistanzaRilevata))
-                    End If
-                    If Math.Abs(DistanzaRilevata - DistanzaMisurata) <= Tolleranza Then
-                        est = True
-                        ' The sign sits between the tolerance and the difference boxes, so it
-                        ' reads "tolerance > difference" when the survey passes.
-                        SegnoLabel.Text = ">"
-                    Else
-                        est = False
-                        SegnoLabel.Text = "<"
-                    End If
-
-                Case 1
-                    If DistanzaRilevata > 300 Then
-                        Tolleranza = 0.55
-                    Else
-                        ' At 300 m this gives 0.05 + 0.0016 × 300 = 0.53 m. Above that it is fixed
-                        ' at 0.55 m.
-                        Tolleranza = 0.05 + 0.0016 * (Convert.ToDouble(DistanzaRilevata))
-                    End If
-                    If Math.Abs(DistanzaRilevata - DistanzaMisurata) <= Tolleranza Then
-                        est = True
-                        SegnoLabel.Text = ">"
-                    Else
-                        est = False
-                        SegnoLabel.Text = "<"
-                    End If
-
-                Case 2
-                    If DistanzaRilevata > 300 Then
-                        Tolleranza = 0.7
-                    Else
-                        ' At 300 m this gives 0.05 + 0.002 × 300 = 0.65 m. Above that it is fixed
-                        ' at 0.70 m.
-                        Tolleranza = 0.05 + 0.002 * (Convert.ToDouble(DistanzaRilevata))
-                    End If
-                    If Math.Abs(DistanzaRilevata - DistanzaMisurata) <= Tolleranza Then
-                        est = True
-                        SegnoLabel.Text = ">"
-                    Else
-                        est = False
-                        SegnoLabel.Text = "<"
-                    End If
-
-            End Select
+            Tolleranza = CalcolaTolleranza(ZonaComboBox.SelectedIndex, DistanzaRilevata)
+            If Differenza <= Tolleranza Then
+                est = True
+                ' The sign sits between the tolerance and the difference boxes, so it
+                ' reads "tolerance > difference" when the survey passes.
+                SegnoLabel.Text = ">"
+            Else
+                est = False
+                SegnoLabel.Text = "<"
+            End If
 
             TolleTextBox.Text = FormatNumber(Tolleranza,
                                              4, TriState.True, TriState.False, TriState.True)
@@ -91,6 +48,44 @@ Public Class FrmTolleranza
         End With
         Exit Sub
     End Sub
+    ''' <summary>
+    ''' Tolerance of a surveyed distance in the zone's index of ZonaComboBox; 0 for no zone.
+    ''' </summary>
+    Friend Shared Function CalcolaTolleranza(Zona As Integer, DistanzaRilevata As Decimal) As Decimal
+        Dim Tolleranza As Decimal
+        Select Case Zona
+            Case 0
+                If DistanzaRilevata > 300 Then
+                    Tolleranza = 0.45
+                Else
+                    ' Tolerance grows with the surveyed distance, e.g. d = 200 m gives 0.05 +
+                    ' 0.0013 × 200 = 0.31 m. Above 300 m it is fixed at 0.45 m, while the
+                    ' formula at exactly 300 m gives 0.44 m.
+                    Tolleranza = 0.05 + 0.0013 * (Convert.ToDouble(DistanzaRilevata))
+                End If
+
+            Case 1
+                If DistanzaRilevata > 300 Then
+                    Tolleranza = 0.55
+                Else
+                    ' At 300 m this gives 0.05 + 0.0016 × 300 = 0.53 m. Above that it is fixed
+                    ' at 0.55 m.
+                    Tolleranza = 0.05 + 0.0016 * (Convert.ToDouble(DistanzaRilevata))
+                End If
+
+            Case 2
+                If DistanzaRilevata > 300 Then
+                    Tolleranza = 0.7
+                Else
+                    ' At 300 m this gives 0.05 + 0.002 × 300 = 0.65 m. Above that it is fixed
+                    ' at 0.70 m.
+                    Tolleranza = 0.05 + 0.002 * (Convert.ToDouble(DistanzaRilevata))
+                End If
+
+        End Select
+        Return Tolleranza
+    End Function
+
     Private Sub Tolleranza_Load(sender As Object, e As EventArgs) Handles Me.Load
 
         ' The first zone is preselected because with SelectedIndex -1 no Case runs, so the

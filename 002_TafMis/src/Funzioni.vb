@@ -116,11 +116,11 @@ Public Module Funzioni
                         Case "Aosta", "Milano", "Napoli", "Roma", "Torino"
                             ' A matched row needs at least five fields. These five provinces use a
                             ' path without the /cr/ and /iur/ parts.
-                            Linkprov = String.Format("https://www.agenziaentrate.gov.it/portale/uffici{0}/-/uffici/uffici_INSTANCE_{1}/" & "dettaglioufficioTerritorio/{2}", arrayCurrentRowProv(4), arrayCurrentRowProv(3), arrayCurrentRowProv(1))
+                            Linkprov = String.Format(My.Settings.IndirizzoPortale & "/uffici{0}/-/uffici/uffici_INSTANCE_{1}/" & "dettaglioufficioTerritorio/{2}", arrayCurrentRowProv(4), arrayCurrentRowProv(3), arrayCurrentRowProv(1))
                         Case "Perugia", "Terni"
-                            Linkprov = String.Format("https://www.agenziaentrate.gov.it/portale/umbria/uffici{0}/-/uffici/uffici_INSTANCE_{1}/" & "dettagliouffTTerritorio/{2}/cr/{3}/iur/{2}", arrayCurrentRowProv(4), arrayCurrentRowProv(3), arrayCurrentRowProv(1), arrayCurrentRowProv(2), arrayCurrentRowProv(1))
+                            Linkprov = String.Format(My.Settings.IndirizzoPortale & "/umbria/uffici{0}/-/uffici/uffici_INSTANCE_{1}/" & "dettagliouffTTerritorio/{2}/cr/{3}/iur/{2}", arrayCurrentRowProv(4), arrayCurrentRowProv(3), arrayCurrentRowProv(1), arrayCurrentRowProv(2), arrayCurrentRowProv(1))
                         Case Else
-                            Linkprov = String.Format("https://www.agenziaentrate.gov.it/portale/uffici{0}/-/uffici/uffici_INSTANCE_{1}/" & "dettagliouffTTerritorio/{2}/cr/{3}/iur/{2}", arrayCurrentRowProv(4), arrayCurrentRowProv(3), arrayCurrentRowProv(1), arrayCurrentRowProv(2), arrayCurrentRowProv(1))
+                            Linkprov = String.Format(My.Settings.IndirizzoPortale & "/uffici{0}/-/uffici/uffici_INSTANCE_{1}/" & "dettagliouffTTerritorio/{2}/cr/{3}/iur/{2}", arrayCurrentRowProv(4), arrayCurrentRowProv(3), arrayCurrentRowProv(1), arrayCurrentRowProv(2), arrayCurrentRowProv(1))
                     End Select
 
                     Exit While
