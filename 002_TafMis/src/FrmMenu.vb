@@ -378,4 +378,88 @@ Partial Public Class FrmMenu
             MsgBox(ex.Message)
         End Try
     End Sub
+    ''' <summary>
+    ''' The listed points (only the selected ones when any are) as KML placemarks, placed by the
+    ''' commune's cadastral origin from Comuni.dat.
+    ''' </summary>
+    Private Sub KmlToolStripButton_Click(sender As Object, e As EventArgs) Handles KmlToolStripButton.Click
+        Dim Pref() As String = IO.File.ReadAllLines(dirApplicationData & "\Preferenze.tfm")
+        Dim righe = ElencoTAFDataGridView.Rows.Cast(Of DataGridViewRow).Where(Function(r) r.Selected OrElse ElencoTAFDataGridView.SelectedRows.Count = 0).ToList
+        Dim origini = TabellaComuni().Rows.Cast(Of DataRow).ToDictionary(Function(c) CStr(c("Codice")))
+        Using saveKML As New SaveFileDialog With {.Title = "Salvataggio file", .DefaultExt = "kml", .AddExtension = True, .InitialDirectory = Pref(3), .FileName = NomeFileEsportazione("kml"), .Filter = "file kml|*.kml"}
+            If saveKML.ShowDialog() <> DialogResult.OK Then Exit Sub
+            Dim kml = <?xml version="1.0" encoding="UTF-8"?>
+                      <kml xmlns="http://www.opengis.net/kml/2.2">
+                          <Document>
+                              <name><%= IO.Path.GetFileNameWithoutExtension(saveKML.FileName) %></name>
+                              <%= From r In righe
+                                  Let origine = origini(CStr(r.Cells(0).Value))
+                                  Let geo = CoordinateGeografiche(CDbl(r.Cells(3).Value), CDbl(r.Cells(4).Value), origine("Lat0"), origine("Lon0"))
+                                  Select <Placemark>
+                                             <name><%= r.Cells(2).Value & "/" & r.Cells(1).Value & "/" & r.Cells(0).Value %></name>
+                                             <description><%= r.Cells(8).Value %></description>
+                                             <Point><coordinates><%= String.Format(Globalization.CultureInfo.InvariantCulture, "{0:F8},{1:F8},0", geo(1), geo(0)) %></coordinates></Point>
+                                         </Placemark> %>
+                          </Document>
+                      </kml>
+            kml.Save(saveKML.FileName)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The next row of the list being printed.
+    ''' </summary>
+    Friend RigaStampa As Integer
+
+    Private Sub Tabella_BeginPrint(sender As Object, e As Printing.PrintEventArgs) Handles TabellaFiduciali.BeginPrint, TabellaMisurate.BeginPrint
+        RigaStampa = 0
+    End Sub
+
+    Private Sub TabellaFiduciali_PrintPage(sender As Object, e As Printing.PrintPageEventArgs) Handles TabellaFiduciali.PrintPage
+        StampaTabella(ElencoTAFDataGridView, "Elenco punti fiduciali - " & ComuneToolStripComboBox.Text, e)
+    End Sub
+
+    Private Sub TabellaMisurate_PrintPage(sender As Object, e As Printing.PrintPageEventArgs) Handles TabellaMisurate.PrintPage
+        StampaTabella(ElencoMisPFDataGridView, "Distanze misurate - " & ComuneMisToolStripTextBox.Text, e)
+    End Sub
+
+    ''' <summary>
+    ''' Prints a list as a table under a heading, as many rows as the page holds, page after page.
+    ''' </summary>
+    Private Sub StampaTabella(griglia As DataGridView, titolo As String, e As Printing.PrintPageEventArgs)
+        Dim carattere As New Font("Arial", 8)
+        Dim grassetto As New Font("Arial", 8, FontStyle.Bold)
+        Dim altezza As Single = carattere.GetHeight(e.Graphics) + 4
+        Dim larghezza As Single = e.MarginBounds.Width / griglia.Columns.Count
+        Dim y As Single = e.MarginBounds.Top
+        e.Graphics.DrawString(titolo, New Font("Arial", 12, FontStyle.Bold), Brushes.Black, e.MarginBounds.Left, y)
+        y += 2 * altezza
+        For c = 0 To griglia.Columns.Count - 1
+            e.Graphics.DrawString(griglia.Columns(c).HeaderText, grassetto, Brushes.Black, New RectangleF(e.MarginBounds.Left + c * larghezza, y, larghezza, altezza))
+        Next
+        y += altezza
+        Do While RigaStampa < griglia.Rows.Count AndAlso y + altezza <= e.MarginBounds.Bottom
+            For c = 0 To griglia.Columns.Count - 1
+                e.Graphics.DrawString(Convert.ToString(griglia.Rows(RigaStampa).Cells(c).FormattedValue), carattere, Brushes.Black, New RectangleF(e.MarginBounds.Left + c * larghezza, y, larghezza, altezza))
+            Next
+            y += altezza
+            RigaStampa += 1
+        Loop
+        e.HasMorePages = RigaStampa < griglia.Rows.Count
+    End Sub
+
+    Private Sub AnteprimaPFToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AnteprimaPFToolStripMenuItem.Click, AnteprimaMisurateToolStripMenuItem.Click
+        PrintPreviewDialog1.Document = If(sender Is AnteprimaPFToolStripMenuItem, TabellaFiduciali, TabellaMisurate)
+        PrintPreviewDialog1.ShowDialog()
+    End Sub
+
+    Private Sub StampaPFToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles StampaPFToolStripMenuItem.Click, StampeMisurateToolStripMenuItem.Click
+        PrintDialog1.Document = If(sender Is StampaPFToolStripMenuItem, TabellaFiduciali, TabellaMisurate)
+        If PrintDialog1.ShowDialog() = DialogResult.OK Then PrintDialog1.Document.Print()
+    End Sub
+
+    Private Sub ImpostaPaginaToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ImpostaPaginaToolStripMenuItem.Click
+        PageSetupDialog1.PageSettings = TabellaFiduciali.DefaultPageSettings
+        If PageSetupDialog1.ShowDialog() = DialogResult.OK Then TabellaMisurate.DefaultPageSettings = PageSetupDialog1.PageSettings
+    End Sub
 End Class

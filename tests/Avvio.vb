@@ -1,0 +1,36 @@
+''' <summary>
+''' FrmMenu as the program builds it, shown, with a province and a commune chosen as a user does.
+''' </summary>
+Public Module Avvio
+
+    Public Function Apri(Optional provincia As String = "ANCONA", Optional comune As String = Nothing) As TafMis.FrmMenu
+        Dim menu As New TafMis.FrmMenu
+        menu.Show()
+        Scegli(menu.ProvincieToolStripComboBox.ComboBox, 1, provincia)
+        menu.PopolaComuni()
+        If comune IsNot Nothing Then Scegli(menu.ComuneToolStripComboBox.ComboBox, 1, comune)
+        Return menu
+    End Function
+
+    Public Sub Scegli(combo As ComboBox, colonna As Integer, valore As String)
+        combo.SelectedIndex = Enumerable.Range(0, combo.Items.Count).First(Function(i) CStr(CType(combo.Items(i), DataRowView)(colonna)) = valore)
+    End Sub
+
+    Public Function Elenca(Optional provincia As String = "ANCONA", Optional comune As String = "Ancona") As TafMis.FrmMenu
+        Dim menu = Apri(provincia, comune)
+        menu.ConfermaToolStripButton.PerformClick()
+        Return menu
+    End Function
+
+    Public Function Colonna(griglia As DataGridView, indice As Integer) As List(Of String)
+        Return griglia.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(indice).Value)).ToList
+    End Function
+
+    Public Sub Seleziona(griglia As DataGridView, ParamArray righe() As Integer)
+        griglia.ClearSelection()
+        For Each r In righe
+            griglia.Rows(r).Selected = True
+        Next
+    End Sub
+
+End Module
