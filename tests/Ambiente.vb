@@ -2,7 +2,8 @@ Imports System.IO
 
 ''' <summary>
 ''' What the tests share: archive folders of their own named in Preferenze.tfm (restored at the
-''' end), and the stand-in started on 127.0.0.1:8391 with a published folder of its own.
+''' end), and the stand-in started on 127.0.0.1:8391 with a published folder of its own, which the
+''' two programs' address settings name.
 ''' </summary>
 Public Class Ambiente
     Implements IDisposable
@@ -20,6 +21,8 @@ Public Class Ambiente
             Directory.CreateDirectory(pref(riga))
         Next
         pref(5) = "http://127.0.0.1:8391/archivi/{0}/{1}"
+        TafMis.My.MySettings.Default("IndirizzoPortale") = "http://127.0.0.1:8391/portale"
+        Update.My.MySettings.Default("IndirizzoDownload") = "http://127.0.0.1:8391"
         pref(6) = "http://127.0.0.1:8391/monografie?comune={0}&foglio={1}&pf={2}"
         File.WriteAllLines(Path.Combine(Cartella, "Preferenze.tfm"), pref)
         RipristinaArchivi()

@@ -15,6 +15,8 @@ Public Class Dialoghi
     ''' is closed with OK.
     ''' </summary>
     Public Sub New(ParamArray risposte() As Func(Of Form, Boolean))
+        ' As in the program, what a job starts in the background comes back to this thread.
+        Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext)
         For Each risposta In risposte
             Me.Risposte.Enqueue(risposta)
         Next
