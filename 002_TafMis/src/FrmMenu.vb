@@ -395,7 +395,7 @@ Partial Public Class FrmMenu
                               <%= From r In righe
                                   Let origine = origini(CStr(r.Cells(0).Value))
                                   Let geo = CoordinateGeografiche(CDbl(r.Cells(3).Value), CDbl(r.Cells(4).Value), origine("Lat0"), origine("Lon0"))
-                                  Select <Placemark>
+                                  Select <Placemark xmlns="http://www.opengis.net/kml/2.2">
                                              <name><%= r.Cells(2).Value & "/" & r.Cells(1).Value & "/" & r.Cells(0).Value %></name>
                                              <description><%= r.Cells(8).Value %></description>
                                              <Point><coordinates><%= String.Format(Globalization.CultureInfo.InvariantCulture, "{0:F8},{1:F8},0", geo(1), geo(0)) %></coordinates></Point>
