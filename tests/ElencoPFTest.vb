@@ -89,4 +89,15 @@ Public Class ElencoPFTest
         Assert.Equal("-830.12", coppie(coppie.FindIndex(Function(c) c.Valore = "POINT") + 3).Valore)
     End Sub
 
+    <Fact>
+    Public Sub InfoApreLaFinestraInformazioniEdEsciChiude()
+        Dim menu = Apri()
+        Using dialoghi As New Dialoghi
+            menu.InfoToolStripButton.PerformClick()
+            Assert.Equal("Informazioni su TafMis", dialoghi.Messaggi.Single)
+        End Using
+        menu.TSBEsci.PerformClick()
+        Assert.True(menu.IsDisposed)
+    End Sub
+
 End Class
