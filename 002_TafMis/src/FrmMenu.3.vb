@@ -15,7 +15,7 @@ Partial Public Class FrmMenu
         SelectedRecord = ElencoTAFDataGridView.Rows.GetRowCount(DataGridViewElementStates.Selected)
         NumRecord = ElencoTAFDataGridView.Rows.Count
 
-        Dim Est, FN, Alt, NomeFilem, NomeFilecv, CodComune, Provincia, Zona As String
+        Dim Est, FN, Alt, NomeFilem, NomeFilecv As String
         Dim LivDXF As Integer
         Dim CodFoglio As String
         Dim DimNome As Single

@@ -46,6 +46,11 @@ Partial Public Class FrmMenu
     ''' </summary>
     Private tipolinea As String
     Private nummapp As String
+    ''' <summary>
+    ''' The list's column that search modes 1 to 3 (sheet, planimetric and altimetric reliability) compare.
+    ''' </summary>
+    Private Shared ReadOnly ColonneFiltro As Integer() = {0, 1, 7, 6}
+
     Private Sub FrmMenu_Load(sender As Object, e As EventArgs) Handles Me.Load
         With ProvincieToolStripComboBox.ComboBox
             .DataSource = TabellaProvince()
@@ -53,11 +58,9 @@ Partial Public Class FrmMenu
             .SelectedIndex = -1
         End With
         SelezioneRicercaToolStripComboBox.Items.AddRange({"Tutti i PF", "Foglio", "Attendibilità planimetrica", "Attendibilità altimetrica", "Descrizione planimetrica", "Descrizione altimetrica", "Vista chilometrica"})
-        Using tolleranza As New FrmTolleranza
-            For Each zona In tolleranza.ZonaComboBox.Items
-                ZonaToolStripComboBox.Items.Add(zona)
-            Next
-        End Using
+        For Each zona In mFrmTolleranza.ZonaComboBox.Items
+            ZonaToolStripComboBox.Items.Add(zona)
+        Next
         TSCScalaDXF.Items.AddRange(ScaleDXF)
         CbBScala.Items.AddRange(ScaleDXF)
         UtenteToolStripLabel.Text = Environment.UserName
@@ -144,10 +147,11 @@ Partial Public Class FrmMenu
         End If
         Dim modo As Integer = SelezioneRicercaToolStripComboBox.SelectedIndex
         Dim X, Y, Raggio As Double
-        If modo = 6 AndAlso Not (IsNumeric(CoordXToolStripText.Text) And IsNumeric(CoordYToolStripText.Text) And IsNumeric(LatoQToolStriptext.Text)) Then
-            MessageBox.Show("Inserire le coordinate del centro e il raggio", "Vista chilometrica", MessageBoxButtons.OK)
-            Exit Sub
-        ElseIf modo = 6 Then
+        If modo = 6 Then
+            If Not (IsNumeric(CoordXToolStripText.Text) And IsNumeric(CoordYToolStripText.Text) And IsNumeric(LatoQToolStriptext.Text)) Then
+                MessageBox.Show("Inserire le coordinate del centro e il raggio", "Vista chilometrica", MessageBoxButtons.OK)
+                Exit Sub
+            End If
             X = CDbl(CoordXToolStripText.Text)
             Y = CDbl(CoordYToolStripText.Text)
             Raggio = CDbl(LatoQToolStriptext.Text)
@@ -163,7 +167,7 @@ Partial Public Class FrmMenu
             Dim riga() As Object = {c(0), c(1) & c(2), "PF" & c(3), Nord, Est, Quota, c(14), c(8), c(5), c(11), c(9) & "/" & c(10), c(12)}
             Select Case modo
                 Case 1, 2, 3
-                    If CStr(riga({0, 1, 7, 6}(modo))) <> FiltriToolStripComboBox.Text Then Continue For
+                    If CStr(riga(ColonneFiltro(modo))) <> FiltriToolStripComboBox.Text Then Continue For
                 Case 4
                     If InStr(c(5), StringaDescrizionePlaText.Text, CompareMethod.Text) = 0 Then Continue For
                 Case 5
@@ -196,7 +200,7 @@ Partial Public Class FrmMenu
             Case 1, 2, 3
                 FiltriToolStripComboBox.Items.Clear()
                 For Each riga As DataGridViewRow In ElencoTAFDataGridView.Rows
-                    Dim valore As String = CStr(riga.Cells({0, 1, 7, 6}(modo)).Value)
+                    Dim valore As String = CStr(riga.Cells(ColonneFiltro(modo)).Value)
                     If Not FiltriToolStripComboBox.Items.Contains(valore) Then FiltriToolStripComboBox.Items.Add(valore)
                 Next
                 campi = {FiltriToolStripComboBox}

@@ -36,9 +36,9 @@ Module MainModule
     ''' The distinct provinces of Comuni.dat: Sigla, Provincia, Regione.
     ''' </summary>
     Function TabellaProvince() As DataTable
-        Dim province As DataTable = TabellaComuni().DefaultView.ToTable(True, "Sigla", "Provincia", "Regione")
-        province.DefaultView.Sort = "Provincia"
-        Return province.DefaultView.ToTable
+        Dim comuni As DataView = TabellaComuni().DefaultView
+        comuni.Sort = "Provincia"
+        Return comuni.ToTable(True, "Sigla", "Provincia", "Regione")
     End Function
 
     ''' <summary>
