@@ -33,4 +33,18 @@ Public Module Avvio
         Next
     End Sub
 
+    ''' <summary>
+    ''' The group code and value pairs of a DXF written on BasePF.dxf, once its sections are seen to
+    ''' be well-formed: HEADER and ENTITIES, each closed, then EOF.
+    ''' </summary>
+    Public Function CoppieDXF(percorso As String) As List(Of (Codice As String, Valore As String))
+        Dim righe = IO.File.ReadAllLines(percorso).Select(Function(r) r.Trim).ToList
+        Dim coppie = Enumerable.Range(0, righe.Count \ 2).Select(Function(i) (Codice:=righe(2 * i), Valore:=righe(2 * i + 1))).ToList
+        Assert.Equal(righe.Count Mod 2, 0)
+        Assert.Equal({"HEADER", "ENTITIES"}, coppie.Where(Function(c) c.Codice = "2").Select(Function(c) c.Valore))
+        Assert.Equal(2, coppie.Where(Function(c) c.Codice = "0").Count(Function(c) c.Valore = "ENDSEC"))
+        Assert.Equal("EOF", coppie.Last.Valore)
+        Return coppie
+    End Function
+
 End Module

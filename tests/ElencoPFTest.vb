@@ -77,12 +77,7 @@ Public Class ElencoPFTest
                 Assert.Contains("Esportazione elenco PF avvenuta con successo", dialoghi.Messaggi.Last)
             End Using
         End Using
-        Dim righe = File.ReadAllLines(dxf).Select(Function(r) r.Trim).ToList
-        Dim coppie = Enumerable.Range(0, righe.Count \ 2).Select(Function(i) (Codice:=righe(2 * i), Valore:=righe(2 * i + 1))).ToList
-        Assert.Equal(righe.Count Mod 2, 0)
-        Assert.Equal({"HEADER", "ENTITIES"}, coppie.Where(Function(c) c.Codice = "2").Select(Function(c) c.Valore))
-        Assert.Equal(2, coppie.Where(Function(c) c.Codice = "0").Count(Function(c) c.Valore = "ENDSEC"))
-        Assert.Equal("EOF", coppie.Last.Valore)
+        Dim coppie = CoppieDXF(dxf)
         Dim punti = coppie.Where(Function(c) c.Codice = "0" AndAlso c.Valore = "POINT").Count
         Assert.Equal(2, punti)
         Assert.Equal({"PF01/0120/A271", "Spigolo fabbricato", "45,2", "PF03/012A/A271", "Pilastro cancello", "44,1"}, coppie.Where(Function(c) c.Codice = "1" AndAlso c.Valore <> "AC1009").Select(Function(c) c.Valore))

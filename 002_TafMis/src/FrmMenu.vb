@@ -466,4 +466,130 @@ Partial Public Class FrmMenu
         PageSetupDialog1.PageSettings = TabellaFiduciali.DefaultPageSettings
         If PageSetupDialog1.ShowDialog() = DialogResult.OK Then TabellaMisurate.DefaultPageSettings = PageSetupDialog1.PageSettings
     End Sub
+    ''' <summary>
+    ''' Reads a map extract (EMP): header, framing, points, parcels, contours and owners, and shows
+    ''' the PNG of the same name beside it.
+    ''' </summary>
+    Private Sub TSBAprifile_Click(sender As Object, e As EventArgs) Handles TSBAprifile.Click
+        Using apriEMP As New OpenFileDialog With {.Title = "Apertura estratto di mappa", .Filter = "file emp|*.emp|tutti i file|*.*", .InitialDirectory = If(TSTCartFileEMP.Text = "", dirApplicationData, IO.Path.GetDirectoryName(TSTCartFileEMP.Text))}
+            If apriEMP.ShowDialog() <> DialogResult.OK Then Exit Sub
+            TSTCartFileEMP.Text = apriEMP.FileName
+        End Using
+        For Each griglia In {DGVFileEMP, DGVElePart, DGVContorni, DGVDitta}
+            griglia.Rows.Clear()
+        Next
+        Dim inv = Globalization.CultureInfo.InvariantCulture
+        Dim righe() As String = IO.File.ReadAllLines(TSTCartFileEMP.Text)
+        For n = 0 To righe.Length - 1
+            Dim c() As String = righe(n).Split("|"c)
+            Select Case c(0)
+                Case "0"
+                    Dim caselle() As TextBox = {TxtBCodUnivoco, TxtBCodFiscTec, TxtBTipo, TxtBProv, TxtBCodComune, TxtBFoglio, TxtBMappali, TxtBProtocollo, TxtBData}
+                    For i = 0 To caselle.Length - 1
+                        caselle(i).Text = c(i + 1)
+                    Next
+                Case "1"
+                    Dim caselle() As TextBox = {TxtBScalaOrig, TxtBDistors, TxtBFattS, TxtBInqE, TxtBInqN, TxtZona}
+                    For i = 0 To caselle.Length - 1
+                        caselle(i).Text = c(i + 1)
+                    Next
+                Case "8"
+                    DGVFileEMP.Rows.Add(n + 1, c(0), If(c(1).StartsWith("PF"), "PF", "P"), c(1), Double.Parse(c(2), inv), Double.Parse(c(3), inv), "", c(4), "", "", "", "")
+                Case "7"
+                    tipolinea = c(1)
+                    nummapp = c(2)
+                    Dim punti() As String = c.Skip(4).ToArray
+                    With If(tipolinea = "P", DGVElePart, DGVContorni)
+                        .Rows.Add(punti.Length, String.Join("-", punti), tipolinea, nummapp, n + 1, Double.Parse(c(3), inv))
+                    End With
+                    If tipolinea = "P" Then
+                        For Each punto As DataGridViewRow In DGVFileEMP.Rows
+                            If punti.Contains(punto.Cells(3).Value) Then punto.Cells(6).Value = Trim(punto.Cells(6).Value & " " & nummapp)
+                        Next
+                    End If
+                Case "5"
+                    DGVDitta.Rows.Add(c.Skip(1).Take(16).ToArray)
+            End Select
+        Next
+        Dim estratto As String = IO.Path.ChangeExtension(TSTCartFileEMP.Text, ".png")
+        PicBoxEstratto.Image = If(IO.File.Exists(estratto), Image.FromFile(estratto), Nothing)
+        LinkLblEstratto.Enabled = PicBoxEstratto.Image IsNot Nothing
+    End Sub
+
+    Private Sub LinkLblEstratto_Click(sender As Object, e As EventArgs) Handles LinkLblEstratto.Click
+        Process.Start(IO.Path.ChangeExtension(TSTCartFileEMP.Text, ".png"))
+    End Sub
+
+    Private Sub DGVFileEMP_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGVFileEMP.CellClick
+        If e.RowIndex >= 0 Then TxtBoxDescrizione.Text = DGVFileEMP.Rows(e.RowIndex).Cells(7).Value
+    End Sub
+
+    Private Sub TSBDeseleziona_Click(sender As Object, e As EventArgs) Handles TSBDeseleziona.Click
+        DGVFileEMP.ClearSelection()
+    End Sub
+
+    Private Sub ButDesDitta_Click(sender As Object, e As EventArgs) Handles ButDesDitta.Click
+        RBDesDitta.Checked = True
+        TSBEsportaDXF.PerformClick()
+    End Sub
+
+    ''' <summary>
+    ''' The extract as a DXF on BasePF.dxf, as EspoDXF writes its file: the points (selected ones when
+    ''' any are) with names and descriptions, and the parcels and contours as closed polylines through
+    ''' their points, as the radio buttons choose.
+    ''' </summary>
+    Private Sub TSBEsportaDXF_Click(sender As Object, e As EventArgs) Handles TSBEsportaDXF.Click
+        If DGVFileEMP.Rows.Count = 0 Then
+            MessageBox.Show("Aprire un file EMP", "Salva in DXF", MessageBoxButtons.OK)
+            Exit Sub
+        End If
+        Dim Pref() As String = IO.File.ReadAllLines(dirApplicationData & "\Preferenze.tfm")
+        Dim ScalaSimbolo As String = ""
+        Dim DimQuota, DimNome As Single
+        DimensioniDXF(If(CbBScala.SelectedIndex <> -1, CbBScala.SelectedIndex, If(TSCScalaDXF.SelectedIndex <> -1, TSCScalaDXF.SelectedIndex, CInt(Pref(11)))), ScalaSimbolo, DimQuota, DimNome)
+        Dim BasePF As String = String.Format("{0}\BasePF.dxf", Application.StartupPath)
+        If Not My.Computer.FileSystem.FileExists(BasePF) Then
+            MessageBox.Show("Il file BasePF.dxf non è presente nella cartella " & BasePF & vbNewLine & "impossibile esportare il file in DXF", "Salva in DXF", MessageBoxButtons.OK)
+            Exit Sub
+        End If
+        Dim coordinate = DGVFileEMP.Rows.Cast(Of DataGridViewRow).ToDictionary(Function(r) CStr(r.Cells(3).Value), Function(r) {CDbl(r.Cells(5).Value), CDbl(r.Cells(4).Value)})
+        Dim numero = Function(v As Double) v.ToString(Globalization.CultureInfo.InvariantCulture)
+        Using saveDXF As New SaveFileDialog With {.Title = "Salvataggio file", .DefaultExt = "dxf", .AddExtension = True, .InitialDirectory = Pref(3), .FileName = IO.Path.GetFileNameWithoutExtension(TSTCartFileEMP.Text) & ".dxf", .Filter = "file dxf|*.dxf"}
+            If saveDXF.ShowDialog() <> DialogResult.OK Then Exit Sub
+            My.Computer.FileSystem.CopyFile(BasePF, saveDXF.FileName, True)
+            Using dxf = My.Computer.FileSystem.OpenTextFileWriter(saveDXF.FileName, True)
+                Dim scrivi = Sub(valori As IEnumerable(Of Object))
+                                 For Each valore In valori
+                                     dxf.WriteLine(valore)
+                                 Next
+                             End Sub
+                scrivi({numero(DimNome), 0, "ENDSEC", 0, "SECTION", 2, "ENTITIES"})
+                If RBDesPunti.Checked Or RBDesTutto.Checked Then
+                    Dim testo = Sub(livello As String, x As Double, y As Double, valore As String) scrivi({0, "TEXT", 8, livello, 6, "BYLAYER", 10, numero(x), 20, numero(y), 30, "0.0000", 40, ScalaSimbolo, 1, valore, 7, "STANDARD", 50, "0.00000", 41, "1.00000"})
+                    For Each punto As DataGridViewRow In DGVFileEMP.Rows
+                        If DGVFileEMP.SelectedRows.Count > 0 AndAlso Not punto.Selected Then Continue For
+                        Dim xy() As Double = coordinate(punto.Cells(3).Value)
+                        scrivi({0, "POINT", 8, "PUNTI", 6, "BYLAYER", 10, numero(xy(0)), 20, numero(xy(1)), 30, "0.0000"})
+                        If CkBNomep.Checked Then testo("NOMI", xy(0) + 0.71 * DimQuota, xy(1) + 0.7 * DimQuota, punto.Cells(3).Value)
+                        If CkBDescrp.Checked Then testo("DESCRIZIONI", xy(0) + 0.71 * DimQuota, xy(1) - (0.7 * DimQuota + CSng(ScalaSimbolo.Replace(".", ","))), punto.Cells(7).Value)
+                    Next
+                End If
+                Dim ditte = DGVDitta.SelectedRows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(2).Value)).ToList
+                Dim linee As New List(Of DataGridViewRow)
+                If RBDesPart.Checked Or RBDesTutto.Checked Then linee.AddRange(DGVElePart.Rows.Cast(Of DataGridViewRow))
+                If RBDesContorni.Checked Or RBDesTutto.Checked Then linee.AddRange(DGVContorni.Rows.Cast(Of DataGridViewRow))
+                If RBDesDitta.Checked Then linee.AddRange(DGVElePart.Rows.Cast(Of DataGridViewRow).Where(Function(r) ditte.Contains(CStr(r.Cells(3).Value))))
+                For Each linea In linee
+                    Dim livello As String = If(linea.Cells(2).Value = "P", "PARTICELLE", "CONTORNI")
+                    scrivi({0, "POLYLINE", 8, livello, 66, 1, 10, "0.0", 20, "0.0", 30, "0.0", 70, 1})
+                    For Each nome In CStr(linea.Cells(1).Value).Split("-"c)
+                        scrivi({0, "VERTEX", 8, livello, 10, numero(coordinate(nome)(0)), 20, numero(coordinate(nome)(1)), 30, "0.0000"})
+                    Next
+                    scrivi({0, "SEQEND"})
+                Next
+                scrivi({0, "ENDSEC", 0, "EOF"})
+            End Using
+            MessageBox.Show("Esportazione dell'estratto avvenuta con successo.", "Salva in DXF", MessageBoxButtons.OK)
+        End Using
+    End Sub
 End Class
