@@ -5,9 +5,17 @@ cd "$(dirname "$0")"
 export LANG=it_IT.UTF-8 MONO_IOMAP=all
 
 installa() {
-    if ! command -v mono >/dev/null || ! command -v Xvfb >/dev/null || ! command -v mkbundle >/dev/null; then
+    if ! command -v mono >/dev/null || ! command -v Xvfb >/dev/null || ! command -v mkbundle >/dev/null \
+        || ! command -v cupsd >/dev/null || [ ! -e /usr/lib/cups/backend/cups-pdf ]; then
         apt-get update -qq
-        DEBIAN_FRONTEND=noninteractive apt-get install -y -qq mono-complete xvfb >/dev/null
+        DEBIAN_FRONTEND=noninteractive apt-get install -y -qq mono-complete xvfb cups printer-driver-cups-pdf >/dev/null
+    fi
+    # A file printer: what TafMis prints lands as a PDF in ~/PDF.
+    pgrep -x cupsd >/dev/null || cupsd
+    for attesa in $(seq 20); do lpstat -r >/dev/null 2>&1 && break; sleep 0.5; done
+    if ! lpstat -p PDF >/dev/null 2>&1; then
+        lpadmin -p PDF -E -v cups-pdf:/ -m lsb/usr/cups-pdf/CUPS-PDF_opt.ppd 2>/dev/null
+        lpadmin -d PDF
     fi
 }
 

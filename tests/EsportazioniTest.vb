@@ -44,19 +44,10 @@ Public Class EsportazioniTest
                     menu.ElencoTAFDataGridView.Rows.Add(menu.ElencoTAFDataGridView.Rows(r).Cells.Cast(Of DataGridViewCell).Select(Function(c) c.Value).ToArray)
                 Next
             Next
-            ' No printer here: the document's own events are raised on a page of A4 at 100 dpi.
-            Dim documento = menu.TabellaFiduciali
-            Dim evento = Function(nome As String) GetType(Printing.PrintDocument).GetMethod(nome, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-            evento("OnBeginPrint").Invoke(documento, {New Printing.PrintEventArgs})
-            Dim pagine = 0
-            Using foglio As New Bitmap(827, 1169), grafica = Graphics.FromImage(foglio)
-                Dim pagina As Printing.PrintPageEventArgs
-                Do
-                    pagina = New Printing.PrintPageEventArgs(grafica, New Rectangle(100, 100, 627, 969), New Rectangle(0, 0, 827, 1169), Nothing)
-                    evento("OnPrintPage").Invoke(documento, {pagina})
-                    pagine += 1
-                Loop While pagina.HasMorePages AndAlso pagine < 100
-            End Using
+            Dim anteprima As New Printing.PreviewPrintController
+            menu.TabellaFiduciali.PrintController = anteprima
+            menu.TabellaFiduciali.Print()
+            Dim pagine = anteprima.GetPreviewPageInfo.Length
             Assert.Equal(126, menu.RigaStampa)
             Assert.InRange(pagine, 2, 5)
         End Using

@@ -436,15 +436,22 @@ Partial Public Class FrmMenu
         Dim altezza As Single = carattere.GetHeight(e.Graphics) + 4
         Dim larghezza As Single = e.MarginBounds.Width / griglia.Columns.Count
         Dim y As Single = e.MarginBounds.Top
+        ' Each cell is cut to its column's width: Mono's printing drops text drawn into a rectangle.
+        Dim cella = Sub(testo As String, font As Font, colonna As Integer)
+                        Do While testo.Length > 0 AndAlso e.Graphics.MeasureString(testo, font).Width > larghezza
+                            testo = testo.Remove(testo.Length - 1)
+                        Loop
+                        e.Graphics.DrawString(testo, font, Brushes.Black, e.MarginBounds.Left + colonna * larghezza, y)
+                    End Sub
         e.Graphics.DrawString(titolo, New Font("Arial", 12, FontStyle.Bold), Brushes.Black, e.MarginBounds.Left, y)
         y += 2 * altezza
         For c = 0 To griglia.Columns.Count - 1
-            e.Graphics.DrawString(griglia.Columns(c).HeaderText, grassetto, Brushes.Black, New RectangleF(e.MarginBounds.Left + c * larghezza, y, larghezza, altezza))
+            cella(griglia.Columns(c).HeaderText, grassetto, c)
         Next
         y += altezza
         Do While RigaStampa < griglia.Rows.Count AndAlso y + altezza <= e.MarginBounds.Bottom
             For c = 0 To griglia.Columns.Count - 1
-                e.Graphics.DrawString(Convert.ToString(griglia.Rows(RigaStampa).Cells(c).FormattedValue), carattere, Brushes.Black, New RectangleF(e.MarginBounds.Left + c * larghezza, y, larghezza, altezza))
+                cella(Convert.ToString(griglia.Rows(RigaStampa).Cells(c).FormattedValue), carattere, c)
             Next
             y += altezza
             RigaStampa += 1
