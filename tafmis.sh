@@ -37,7 +37,8 @@ case "${1:-}" in
         installa
         dotnet build tests/Tests.vbproj
         schermo
-        cd bin && mono xunit.console.exe Tests.dll -parallel none
+        # In the runner's own domain: unloading a test domain hangs Mono's timer thread at times.
+        cd bin && mono xunit.console.exe Tests.dll -parallel none -noappdomain
         ;;
     avvia)
         installa

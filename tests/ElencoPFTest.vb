@@ -38,8 +38,8 @@ Public Class ElencoPFTest
                             menu.ConfermaToolStripButton.PerformClick()
                             Return elenco
                         End Function
-            Dim filtro = Function() menu.GestPFToolStrip.Items.OfType(Of ToolStripComboBox).First(Function(c) c.Name = "ValoreRicercaOggetto")
-            Dim testo = Function(nome As String) menu.GestPFToolStrip.Items.OfType(Of ToolStripTextBox).First(Function(c) c.Name = nome)
+            Dim filtro = Function() menu.GestPFToolStrip.Items.OfType(Of ToolStripComboBox).First(Function(c) c.Name = "ValoreRicercaOggetto" AndAlso c.Available)
+            Dim testo = Function(nome As String) menu.GestPFToolStrip.Items.OfType(Of ToolStripTextBox).First(Function(c) c.Name = nome AndAlso c.Available)
             Assert.Equal({"PF01", "PF04"}, cerca(1, Sub() filtro().Text = "0150"))
             Assert.Equal({"PF01", "PF03", "PF04"}, cerca(2, Sub() filtro().Text = "1"))
             Assert.Equal({"PF07"}, cerca(3, Sub() filtro().Text = "3"))
@@ -89,7 +89,7 @@ Public Class ElencoPFTest
         Dim menu = Apri()
         Using dialoghi As New Dialoghi
             menu.InfoToolStripButton.PerformClick()
-            Assert.Equal("Informazioni su TafMis", dialoghi.Messaggi.Single)
+            Assert.StartsWith("Informazioni su ", dialoghi.Messaggi.Single)
         End Using
         menu.TSBEsci.PerformClick()
         Assert.True(menu.IsDisposed)

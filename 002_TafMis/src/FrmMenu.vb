@@ -187,13 +187,11 @@ Partial Public Class FrmMenu
     End Sub
 
     ''' <summary>
-    ''' Puts the fields of the search mode on GestPFToolStrip, before ConfermaToolStripButton.
+    ''' Shows the fields of the search mode on GestPFToolStrip, before ConfermaToolStripButton, and
+    ''' hides the others: they stay on the strip, so that the form disposes them.
     ''' </summary>
     Private Sub SelezioneRicercaToolStripComboBox_SelectedIndexChanged(sender As Object, e As EventArgs) Handles SelezioneRicercaToolStripComboBox.SelectedIndexChanged
         Dim tutti() As ToolStripItem = {FiltriToolStripComboBox, StringaDescrizionePlaText, StringaDescrizioneAltText, CoordXToolStripLabel, CoordXToolStripText, CoordYToolStripLabel, CoordYToolStripText, LatoQToolStripLabel, LatoQToolStriptext}
-        For Each campo In tutti
-            GestPFToolStrip.Items.Remove(campo)
-        Next
         Dim campi() As ToolStripItem = {}
         Dim modo As Integer = SelezioneRicercaToolStripComboBox.SelectedIndex
         Select Case modo
@@ -211,8 +209,9 @@ Partial Public Class FrmMenu
             Case 6
                 campi = {CoordXToolStripLabel, CoordXToolStripText, CoordYToolStripLabel, CoordYToolStripText, LatoQToolStripLabel, LatoQToolStriptext}
         End Select
-        For Each campo In campi.Reverse
-            GestPFToolStrip.Items.Insert(GestPFToolStrip.Items.IndexOf(ConfermaToolStripButton), campo)
+        For Each campo In tutti
+            If Not GestPFToolStrip.Items.Contains(campo) Then GestPFToolStrip.Items.Insert(GestPFToolStrip.Items.IndexOf(ConfermaToolStripButton), campo)
+            campo.Available = campi.Contains(campo)
         Next
     End Sub
 
