@@ -64,6 +64,7 @@ Partial Public Class FrmMenu
         TSCScalaDXF.Items.AddRange(ScaleDXF)
         CbBScala.Items.AddRange(ScaleDXF)
         UtenteToolStripLabel.Text = Environment.UserName
+        AddHandler DistRilToolStripTextBox.KeyPress, AddressOf mFrmTolleranza.DistRilevataTextBox_KeyPress
         AggiornaLinkToolStripStatusLabel.Visible = Not IO.File.Exists(dirApplicationData & "\Link_Catastali_Provincie.dat")
         Aggiornaicone()
     End Sub
@@ -262,14 +263,6 @@ Partial Public Class FrmMenu
             riga.Cells(5).Value = FormatNumber(Differenza, 2, TriState.True, TriState.False, TriState.True)
             riga.Cells(6).Value = If(Differenza <= Tolleranza, "Rientra nella tolleranza", "Fuori tolleranza")
         Next
-    End Sub
-
-    Private Sub DistRilToolStripTextBox_KeyPress(sender As Object, e As KeyPressEventArgs) Handles DistRilToolStripTextBox.KeyPress
-        If Not Char.IsDigit(e.KeyChar) And Not Char.IsControl(e.KeyChar) And e.KeyChar <> "." Then
-            e.Handled = True
-        ElseIf e.KeyChar = "." Then
-            e.KeyChar = ","
-        End If
     End Sub
 
     Private Sub DistRilToolStripTextBox_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles DistRilToolStripTextBox.Validating

@@ -93,7 +93,7 @@ Public Class FrmTolleranza
         ZonaComboBox.SelectedIndex = 0
     End Sub
 
-    Private Sub DistRilevataTextBox_KeyPress(sender As Object, e As KeyPressEventArgs) Handles DistRilevataTextBox.KeyPress
+    Friend Sub DistRilevataTextBox_KeyPress(sender As Object, e As KeyPressEventArgs) Handles DistRilevataTextBox.KeyPress
 
         If Not Char.IsDigit(e.KeyChar) And Not Char.IsControl(e.KeyChar) And e.KeyChar <> "." Then
             e.Handled = True
