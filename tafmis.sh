@@ -6,9 +6,9 @@ export LANG=it_IT.UTF-8 MONO_IOMAP=all
 
 installa() {
     if ! command -v mono >/dev/null || ! command -v Xvfb >/dev/null || ! command -v mkbundle >/dev/null \
-        || ! command -v cupsd >/dev/null || [ ! -e /usr/lib/cups/backend/cups-pdf ]; then
+        || ! command -v cupsd >/dev/null || [ ! -e /usr/lib/cups/backend/cups-pdf ] || ! command -v xdg-open >/dev/null; then
         apt-get update -qq
-        DEBIAN_FRONTEND=noninteractive apt-get install -y -qq mono-complete xvfb cups printer-driver-cups-pdf >/dev/null
+        DEBIAN_FRONTEND=noninteractive apt-get install -y -qq mono-complete xvfb cups printer-driver-cups-pdf xdg-utils >/dev/null
     fi
     # A file printer: what TafMis prints lands as a PDF in ~/PDF.
     pgrep -x cupsd >/dev/null || cupsd

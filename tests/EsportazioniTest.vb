@@ -37,7 +37,7 @@ Public Class EsportazioniTest
     End Sub
 
     <Fact>
-    Public Sub StampaUnElencoPiuLungoDiUnaPagina()
+    Public Sub StampaUnElencoPiuLungoDiUnaPaginaAncheDopoLAnteprima()
         Using menu = Elenca()
             For copia = 1 To 20
                 For r = 0 To 5
@@ -50,6 +50,17 @@ Public Class EsportazioniTest
             Dim pagine = anteprima.GetPreviewPageInfo.Length
             Assert.Equal(126, menu.RigaStampa)
             Assert.InRange(pagine, 2, 5)
+            ' After the preview, Stampa reaches the printer: CUPS's PDF printer writes a new file.
+            Dim pdf = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+            Dim prima = If(Directory.Exists(pdf), Directory.GetFiles(pdf).Length, 0)
+            Using dialoghi As New Dialoghi()
+                menu.StampaPFToolStripMenuItem.PerformClick()
+            End Using
+            For attesa = 1 To 100
+                If Directory.Exists(pdf) AndAlso Directory.GetFiles(pdf).Length > prima Then Exit For
+                Threading.Thread.Sleep(200)
+            Next
+            Assert.Equal(prima + 1, Directory.GetFiles(pdf).Length)
         End Using
     End Sub
 

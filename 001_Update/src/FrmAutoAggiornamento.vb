@@ -12,7 +12,7 @@ Public Class FrmAutoAggiornamento
     Private Sub AutoAggiornamento_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         If ApreSoftwareCheckBox.Checked Then
             Try
-                System.Diagnostics.Process.Start(Application.StartupPath & "\TafMis.exe")
+                System.Diagnostics.Process.Start(IO.Path.Combine(Application.StartupPath, "TafMis.exe"))
             Catch ex As Exception
                 MsgBox(ex.Message)
             End Try

@@ -369,7 +369,7 @@ Partial Public Class FrmMenu
     ''' </summary>
     Private Sub AggiornaToolStripButton_Click(sender As Object, e As EventArgs) Handles AggiornaToolStripButton.Click, AggiornaLinkToolStripStatusLabel.Click
         Try
-            Process.Start(dirApplicationData & "\Update.exe")
+            Process.Start(IO.Path.Combine(dirApplicationData, "Update.exe"))
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -458,6 +458,7 @@ Partial Public Class FrmMenu
 
     Private Sub StampaPFToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles StampaPFToolStripMenuItem.Click, StampeMisurateToolStripMenuItem.Click
         PrintDialog1.Document = If(sender Is StampaPFToolStripMenuItem, TabellaFiduciali, TabellaMisurate)
+        PrintDialog1.Document.PrintController = New Printing.StandardPrintController ' a preview leaves its own on the document
         If PrintDialog1.ShowDialog() = DialogResult.OK Then PrintDialog1.Document.Print()
     End Sub
 
