@@ -35,6 +35,8 @@ Public Class ElencoPFTest
                             menu.ConfermaToolStripButton.PerformClick()
                             Dim elenco = Colonna(menu.ElencoTAFDataGridView, 2)
                             menu.SelezioneRicercaToolStripComboBox.SelectedIndex = 0
+                            ' A hidden field leaves no box over Conferma.
+                            Assert.Empty(menu.GestPFToolStrip.Items.OfType(Of ToolStripControlHost).Where(Function(c) Not c.Available AndAlso c.Control.Visible))
                             menu.ConfermaToolStripButton.PerformClick()
                             Return elenco
                         End Function

@@ -212,7 +212,7 @@ Partial Public Class FrmMenu
         End Select
         For Each campo In tutti
             If Not GestPFToolStrip.Items.Contains(campo) Then GestPFToolStrip.Items.Insert(GestPFToolStrip.Items.IndexOf(ConfermaToolStripButton), campo)
-            campo.Available = campi.Contains(campo)
+            campo.Visible = campi.Contains(campo)
         Next
     End Sub
 
