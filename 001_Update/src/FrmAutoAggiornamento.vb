@@ -9,7 +9,15 @@ Public Class FrmAutoAggiornamento
     Public WithEvents AggiornamentoLinkTM As WebClient
     Private VersProg As Array
 
+    Private Sub AutoAggiornamento_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        ' The form stays open while a download runs, so that closing it does not cut a file short.
+        e.Cancel = {AggiornamentoEXE, AggiornamentoDXF, AggiornamentoUpdate, AggiornamentoLinkTM}.Any(Function(w) w IsNot Nothing AndAlso w.IsBusy)
+    End Sub
+
     Private Sub AutoAggiornamento_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        For Each client In {AggiornamentoEXE, AggiornamentoDXF, AggiornamentoUpdate, AggiornamentoLinkTM}
+            If client IsNot Nothing Then client.Dispose()
+        Next
         If ApreSoftwareCheckBox.Checked Then
             Try
                 System.Diagnostics.Process.Start(IO.Path.Combine(Application.StartupPath, "TafMis.exe"))
@@ -24,11 +32,16 @@ Public Class FrmAutoAggiornamento
         Dim urlversprog = My.Settings.IndirizzoDownload & "/Versione.txt"
         Dim verEXE, verUPDATE, hashDXF, hashLINKTM As String
         Try
-            Dim wClient As New WebClient
-            Dim StringaVersioni As String = wClient.DownloadString(urlversprog)
-            VersProg = Split(StringaVersioni, ",").ToArray
+            Using wClient As New WebClient
+                Dim StringaVersioni As String = wClient.DownloadString(urlversprog)
+                VersProg = Split(StringaVersioni, ",").ToArray
+            End Using
         Catch ex As Exception
             MsgBox(vbCrLf & ex.Message)
+            ' With no published versions there is nothing to choose.
+            For Each scelta In {EXECheckBox, UpDateCheckBox, DXFCheckBox, LinkTMCheckBox}
+                scelta.Enabled = False
+            Next
             Exit Sub
         End Try
         verEXE = FileVersionInfo.GetVersionInfo(Application.StartupPath & "\TafMis.exe").FileVersion
@@ -39,7 +52,7 @@ Public Class FrmAutoAggiornamento
         Else
             hashLINKTM = "Non presente"
         End If
-        If VersProg(0).ToString.Replace(".", "") > verEXE.Replace(".", "") Then
+        If New Version(VersProg(0).ToString) > New Version(verEXE) Then
             EXECheckBox.Checked = True
             VerTMALabel.Text = verEXE
             VerTMULabel.Text = VersProg(0)
@@ -58,7 +71,7 @@ Public Class FrmAutoAggiornamento
             VerDXFULabel.Text = VersProg(2)
         End If
 
-        If VersProg(1).ToString.Replace(".", "") > verUPDATE.Replace(".", "") Then
+        If New Version(VersProg(1).ToString) > New Version(verUPDATE) Then
             UpDateCheckBox.Checked = True
             VerUPALabel.Text = verUPDATE
             VerUPULabel.Text = VersProg(1)
@@ -89,6 +102,7 @@ Public Class FrmAutoAggiornamento
 
 
     Private Sub AvviaButton_Click(sender As Object, e As EventArgs) Handles AvviaButton.Click
+        AvviaButton.Enabled = False
         AggiornamentoEXE = New WebClient
         AggiornamentoDXF = New WebClient
         AggiornamentoUpdate = New WebClient
@@ -105,7 +119,7 @@ Public Class FrmAutoAggiornamento
             AddHandler AggiornamentoDXF.DownloadProgressChanged, AddressOf AggiornamentoDXF_DownloadProgressChanged
             AddHandler AggiornamentoDXF.DownloadFileCompleted, AddressOf AggDXFCompletato
             Try
-                AggiornamentoDXF.DownloadFileAsync(New Uri(linkDXF), Application.StartupPath & "\BasePF.dxf")
+                AggiornamentoDXF.DownloadFileAsync(New Uri(linkDXF), Application.StartupPath & "\BasePF.dxf" & ".tmp", Application.StartupPath & "\BasePF.dxf")
             Catch ex As Exception
                 MsgBox(vbCrLf & ex.Message)
             End Try
@@ -115,7 +129,7 @@ Public Class FrmAutoAggiornamento
             AddHandler AggiornamentoLinkTM.DownloadProgressChanged, AddressOf AggiornamentoLinkTM_DownloadProgressChanged
             AddHandler AggiornamentoLinkTM.DownloadFileCompleted, AddressOf AggLinkTMCompletato
             Try
-                AggiornamentoLinkTM.DownloadFileAsync(New Uri(LinkLinkTM), Application.StartupPath & "\Link_Catastali_Provincie.dat")
+                AggiornamentoLinkTM.DownloadFileAsync(New Uri(LinkLinkTM), Application.StartupPath & "\Link_Catastali_Provincie.dat" & ".tmp", Application.StartupPath & "\Link_Catastali_Provincie.dat")
             Catch ex As Exception
                 MsgBox(vbCrLf & ex.Message)
             End Try
@@ -125,7 +139,7 @@ Public Class FrmAutoAggiornamento
             AddHandler AggiornamentoUpdate.DownloadProgressChanged, AddressOf AggiornamentoUpdate_DownloadProgressChanged
             AddHandler AggiornamentoUpdate.DownloadFileCompleted, AddressOf AggUpdateCompletato
             Try
-                AggiornamentoUpdate.DownloadFileAsync(New Uri(linkUpdate), DirAggiornamento & "\Update.exe")
+                AggiornamentoUpdate.DownloadFileAsync(New Uri(linkUpdate), DirAggiornamento & "\Update.exe" & ".tmp", DirAggiornamento & "\Update.exe")
             Catch ex As Exception
                 MsgBox(vbCrLf & ex.Message)
             End Try
@@ -135,7 +149,7 @@ Public Class FrmAutoAggiornamento
             AddHandler AggiornamentoEXE.DownloadProgressChanged, AddressOf AggiornamentoEXE_DownloadProgressChanged
             AddHandler AggiornamentoEXE.DownloadFileCompleted, AddressOf AggEXECompletato
             Try
-                AggiornamentoEXE.DownloadFileAsync(New Uri(linkEXE), Application.StartupPath & "\TafMis.exe")
+                AggiornamentoEXE.DownloadFileAsync(New Uri(linkEXE), Application.StartupPath & "\TafMis.exe" & ".tmp", Application.StartupPath & "\TafMis.exe")
             Catch ex As Exception
                 MsgBox(vbCrLf & ex.Message)
             End Try
@@ -163,21 +177,38 @@ Public Class FrmAutoAggiornamento
         LinkTMIncLabel.Text = FormatPercent(e.ProgressPercentage / 100, 0)
     End Sub
 
-    Private Sub AggEXECompletato()
-        EXEIncLabel.Text = "OK"
+    Private Sub AggEXECompletato(sender As Object, e As System.ComponentModel.AsyncCompletedEventArgs)
+        EXEIncLabel.Text = Completato(e)
     End Sub
 
-    Private Sub AggDXFCompletato()
-        DXFIncLabel.Text = "OK"
+    Private Sub AggDXFCompletato(sender As Object, e As System.ComponentModel.AsyncCompletedEventArgs)
+        DXFIncLabel.Text = Completato(e)
     End Sub
 
-    Private Sub AggUpdateCompletato()
-        UpdateLabel.Text = "OK"
+    Private Sub AggUpdateCompletato(sender As Object, e As System.ComponentModel.AsyncCompletedEventArgs)
+        UpdateLabel.Text = Completato(e)
     End Sub
 
-    Private Sub AggLinkTMCompletato()
-        LinkTMIncLabel.Text = "OK"
+    Private Sub AggLinkTMCompletato(sender As Object, e As System.ComponentModel.AsyncCompletedEventArgs)
+        LinkTMIncLabel.Text = Completato(e)
     End Sub
+
+    ''' <summary>
+    ''' A file downloaded whole takes the place of the one in use; a failed download leaves that one as it was.
+    ''' </summary>
+    Private Function Completato(e As System.ComponentModel.AsyncCompletedEventArgs) As String
+        Dim destinazione As String = e.UserState
+        Try
+            If e.Error IsNot Nothing Then Throw e.Error
+            File.Delete(destinazione)
+            File.Move(destinazione & ".tmp", destinazione)
+            Return "OK"
+        Catch ex As Exception
+            File.Delete(destinazione & ".tmp")
+            MsgBox(vbCrLf & ex.Message)
+            Return "Errore"
+        End Try
+    End Function
 
     Private Sub EsciButton_Click(sender As Object, e As EventArgs) Handles EsciButton.Click
         Close()
@@ -188,7 +219,7 @@ Public Class FrmAutoAggiornamento
             VerTMALabel.Text = LeggeVers("TM")(0)
             AvviaButton.Enabled = True
         Else
-            AvviaButton.Enabled = False
+            AvviaButton.Enabled = EXECheckBox.Checked Or UpDateCheckBox.Checked Or DXFCheckBox.Checked Or LinkTMCheckBox.Checked
             VerTMULabel.Text = LeggeVers("TM")(1)
         End If
     End Sub
@@ -198,7 +229,7 @@ Public Class FrmAutoAggiornamento
             VerDXFALabel.Text = LeggeVers("DXF")(0)
             AvviaButton.Enabled = True
         Else
-            AvviaButton.Enabled = False
+            AvviaButton.Enabled = EXECheckBox.Checked Or UpDateCheckBox.Checked Or DXFCheckBox.Checked Or LinkTMCheckBox.Checked
             VerDXFULabel.Text = LeggeVers("DXF")(1)
         End If
     End Sub
@@ -208,7 +239,7 @@ Public Class FrmAutoAggiornamento
             VerUPALabel.Text = LeggeVers("UP")(0)
             AvviaButton.Enabled = True
         Else
-            AvviaButton.Enabled = False
+            AvviaButton.Enabled = EXECheckBox.Checked Or UpDateCheckBox.Checked Or DXFCheckBox.Checked Or LinkTMCheckBox.Checked
             VerUPULabel.Text = LeggeVers("UP")(1)
         End If
     End Sub
@@ -218,7 +249,7 @@ Public Class FrmAutoAggiornamento
             VerLinkTMALabel.Text = LeggeVers("DAT")(0)
             AvviaButton.Enabled = True
         Else
-            AvviaButton.Enabled = False
+            AvviaButton.Enabled = EXECheckBox.Checked Or UpDateCheckBox.Checked Or DXFCheckBox.Checked Or LinkTMCheckBox.Checked
             VerLinkTMULabel.Text = LeggeVers("DAT")(1)
         End If
     End Sub
@@ -251,7 +282,8 @@ Public Class FrmAutoAggiornamento
 
     Public Function CalcolaHash(pathfile As String)
         Dim Datafile As Byte() = System.IO.File.ReadAllBytes(pathfile)
-        Dim Md5CSP As New MD5CryptoServiceProvider
-        Return UCase(Convert.ToBase64String(Md5CSP.ComputeHash(Datafile)))
+        Using Md5CSP As New MD5CryptoServiceProvider
+            Return UCase(Convert.ToBase64String(Md5CSP.ComputeHash(Datafile)))
+        End Using
     End Function
 End Class
