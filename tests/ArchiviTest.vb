@@ -40,6 +40,37 @@ Public Class ArchiviTest
             Assert.Equal(data.ToShortDateString, menu.DataAggMisToolStripTextBox.Text)
             Assert.NotEqual(Color.Aquamarine, colore.Single)
         End Using
+        ' Without the office's page the archives keep the time of their download.
+        TafMis.My.MySettings.Default("IndirizzoPortale") = "http://127.0.0.1:1/portale"
+        Try
+            Using menu = Apri(), dialoghi As New Dialoghi(AttendiImportazione(colore))
+                menu.AggiornaToolStripButton1.PerformClick()
+            End Using
+        Finally
+            TafMis.My.MySettings.Default("IndirizzoPortale") = "http://127.0.0.1:8391/portale"
+        End Try
+        Assert.Equal(Today, File.GetLastWriteTime(Path.Combine(Ambiente.Cartelle(0), "ANCONA.TAF")).Date)
+        ' When the archives cannot be had, the third failed attempt shows the error and frees Esci.
+        Dim prefPath = Path.Combine(Ambiente.Cartella, "Preferenze.tfm")
+        Dim pref = File.ReadAllLines(prefPath)
+        File.WriteAllLines(prefPath, pref.Select(Function(r, i) If(i = 5, "http://127.0.0.1:1/archivi/{0}/{1}", r)))
+        Dim fine = Now.AddSeconds(20), esci As Boolean
+        Try
+            Using menu = Apri(), dialoghi As New Dialoghi(Function(f)
+                                                              If TypeOf f IsNot TafMis.FrmImporta Then Return Not Dialoghi.Premi(DialogResult.OK)(f)
+                                                              Dim importa = CType(f, TafMis.FrmImporta)
+                                                              If Not importa.BtuEsci.Enabled AndAlso Now < fine Then Return False
+                                                              esci = importa.BtuEsci.Enabled
+                                                              importa.Close()
+                                                              Return True
+                                                          End Function)
+                menu.AggiornaToolStripButton1.PerformClick()
+                Assert.Equal(2, dialoghi.Messaggi.Count)
+            End Using
+        Finally
+            File.WriteAllLines(prefPath, pref)
+        End Try
+        Assert.True(esci)
     End Sub
 
     <Fact>

@@ -71,15 +71,34 @@ Public Class ElencoPFTest
 
     <Fact>
     Public Sub EsportaIPFSelezionatiInDXF()
-        Dim dxf = Path.Combine(Ambiente.Cartelle(3), "Ancona-A271.dxf")
-        Using menu = Elenca()
-            Seleziona(menu.ElencoTAFDataGridView, 0, 2)
-            Using dialoghi As New Dialoghi(Dialoghi.File(dxf), Dialoghi.Premi(DialogResult.No))
-                menu.EspoDXFToolStripButton.PerformClick()
-                Assert.Contains("Esportazione elenco PF avvenuta con successo", dialoghi.Messaggi.Last)
+        Dim dxf = Path.Combine(Ambiente.Cartelle(3), "con spazi", "Ancona-A271.dxf")
+        Directory.CreateDirectory(Path.GetDirectoryName(dxf))
+        ' The program that opens the DXF (line 4, with line 9 True) writes down what it is given.
+        Dim apri = Path.Combine(Ambiente.Radice, "apri.sh")
+        File.WriteAllText(apri, "#!/bin/sh" & vbLf & "printf '%s\n' ""$@"" > """ & apri & ".arg""" & vbLf)
+        Process.Start("chmod", "+x " & apri).WaitForExit()
+        Dim prefPath = Path.Combine(Ambiente.Cartella, "Preferenze.tfm")
+        Dim pref = File.ReadAllLines(prefPath)
+        File.WriteAllLines(prefPath, pref.Select(Function(r, i) If(i = 4, apri, If(i = 9, "True", r))))
+        Try
+            Using menu = Elenca()
+                menu.TSCScalaDXF.SelectedIndex = 0
+                Seleziona(menu.ElencoTAFDataGridView, 0, 2)
+                Using dialoghi As New Dialoghi(Dialoghi.File(dxf), Dialoghi.Premi(DialogResult.Yes))
+                    menu.EspoDXFToolStripButton.PerformClick()
+                    Assert.Contains("Esportazione elenco PF avvenuta con successo", dialoghi.Messaggi.Last)
+                End Using
             End Using
-        End Using
+        Finally
+            File.WriteAllLines(prefPath, pref)
+        End Try
+        For attesa = 1 To 50
+            If File.Exists(apri & ".arg") AndAlso New FileInfo(apri & ".arg").Length > 0 Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Assert.Equal({dxf}, File.ReadAllLines(apri & ".arg"))
         Dim coppie = CoppieDXF(dxf)
+        Assert.Equal("0.2", coppie(coppie.FindIndex(Function(c) c.Valore = "$TEXTSIZE") + 1).Valore)
         Dim punti = coppie.Where(Function(c) c.Codice = "0" AndAlso c.Valore = "POINT").Count
         Assert.Equal(2, punti)
         Assert.Equal({"PF01/0120/A271", "Spigolo fabbricato", "45,2", "PF03/012A/A271", "Pilastro cancello", "44,1"}, coppie.Where(Function(c) c.Codice = "1" AndAlso c.Valore <> "AC1009").Select(Function(c) c.Valore))

@@ -21,7 +21,11 @@ Public Class MisurateTest
 
             Using dialoghi As New Dialoghi
                 menu.CalcolaTollToolStripButton.PerformClick()
-                Assert.Equal("Inserire nei rispettivi campi le distanze richieste", dialoghi.Messaggi.Single)
+                ' A distance that cannot be read is left as typed and asked for again.
+                menu.DistRilToolStripTextBox.Text = "317,,8"
+                menu.ValidateChildren()
+                menu.CalcolaTollToolStripButton.PerformClick()
+                Assert.Equal({"Inserire nei rispettivi campi le distanze richieste", "Inserire nei rispettivi campi le distanze richieste"}, dialoghi.Messaggi)
             End Using
             menu.DistRilToolStripTextBox.Text = "317,8"
             menu.ZonaToolStripComboBox.SelectedIndex = 0
@@ -75,6 +79,14 @@ Public Class MisurateTest
             Assert.Equal({"0,6500", ">"}, calcola(2, "300", "299,35"))
             Assert.Equal({"0,7000", "<"}, calcola(2, "301", "300,29"))
             Assert.Equal("Attenzione! distanza fuori tolleranza", tolleranza.EsitoTextBox.Text)
+            tolleranza.DistRilevataTextBox.Text = "300,,5"
+            tolleranza.DistMisurataTextBox.Text = "trecento"
+            tolleranza.ValidateChildren()
+            Using dialoghi As New Dialoghi
+                tolleranza.CalcolaButton.PerformClick()
+                Assert.Equal("Inserire nei rispettivi campi le distanze richieste", dialoghi.Messaggi.Single)
+            End Using
+            Assert.Equal("300,,5", tolleranza.DistRilevataTextBox.Text)
         End Using
     End Sub
 

@@ -11,8 +11,8 @@ Public Class FrmImporta
     Dim sigla As String = Nothing
     Dim regione As String = Nothing
 
-    Dim dataTAF As Date
-    Dim dataMis As Date
+    Dim dataTAF As Date = Now
+    Dim dataMis As Date = Now
 
     Private Sub FrmImporta_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
@@ -71,12 +71,14 @@ Public Class FrmImporta
             'fatto correttamente esce
             Call Verifica_date_archivi()
             AggiornaDateTAFMis(dataTAF, dataMis, sigla)
-        Else
+        ElseIf LblTentM.Text < 3 Then
             ' A failed Misurate download restarts the whole sequence, so the TAF archive is
             ' downloaded and extracted again.
             LblTentM.Text += 1
             ImportaTafMis()
-
+        Else
+            MsgBox(vbNewLine & e.Error.Message)
+            Me.BtuEsci.Enabled = True
         End If
 
     End Sub
@@ -117,11 +119,14 @@ Public Class FrmImporta
             secondClient.DownloadFileAsync(New Uri(LinkMis), fileSMis & "Dist.zip")
 
             'fatto correttamente esce
-        Else
+        ElseIf LblTenT.Text < 3 Then
             ' Adds one to the attempt counter shown on the form and restarts the download from the
-            ' TAF archive.
+            ' TAF archive, three attempts in all; then the error is shown and the form can be closed.
             LblTenT.Text += 1
             ImportaTafMis()
+        Else
+            MsgBox(vbNewLine & e.Error.Message)
+            Me.BtuEsci.Enabled = True
         End If
     End Sub
     Private Sub ShowDownloadProgressTaf(ByVal sender As Object, ByVal e As DownloadProgressChangedEventArgs)
@@ -192,7 +197,7 @@ Public Class FrmImporta
         Dim link As String = Funzioni.LinkTafMis(Funzioni.Provlink)
         Dim datiScaricati As String = MainModule.Scarica(link)
         Dim plainMessage As String = Regex.Replace(datiScaricati, "<[^>]*>", "")
-        ' If the page text is "False", dataTAF and dataMis keep their previous values.
+        ' If the page text is "False", dataTAF and dataMis keep the time of the download.
         If plainMessage <> "False" Then
             Dim StartTxtTaf As Integer
             StartTxtTaf = plainMessage.LastIndexOf("Download TAF")

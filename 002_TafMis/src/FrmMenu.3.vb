@@ -85,8 +85,9 @@ Partial Public Class FrmMenu
                 ' BasePF template. The first value is the name size for the chosen scale, placed
                 ' right after the template's last line, so the template has to end where that
                 ' value belongs.
-                With My.Computer.FileSystem.OpenTextFileWriter(.FileName, True)
-                    .WriteLine(DimNome)
+                Using scrittura = My.Computer.FileSystem.OpenTextFileWriter(.FileName, True)
+                With scrittura
+                    .WriteLine(Replace(DimNome, ",", "."))
                     'chiudo modelspace
                     .WriteLine("0")
                     .WriteLine("ENDSEC")
@@ -193,10 +194,9 @@ Partial Public Class FrmMenu
                                         .WriteLine("6")
                                         .WriteLine("BYLAYER")
                                         .WriteLine("10")
-                                        ' The dot is swapped for a comma before conversion, so the
-                                        ' text height is read as a number with a comma as decimal
-                                        ' separator.
-                                        Dim Xs As Single = CSng(ScalaSimbolo.Replace(".", ","))
+                                        ' The text height is written with a dot, which Val reads
+                                        ' whatever the culture.
+                                        Dim Xs As Single = Val(ScalaSimbolo)
                                         Dim Ys As String = ((Convert.ToDouble(CY) + (0.71 * DimQuota)).ToString).Replace(",", ".")
                                         ' The description sits below the point by the label offset
                                         ' plus one text height. At scale index 2 this is 0.7 × 0.5
@@ -239,7 +239,7 @@ Partial Public Class FrmMenu
                                         ' The height text sits to the left of the point. At scale
                                         ' index 2, X moves back by 11 × 0.5 = 5.5 and Y up by
                                         ' 0.35.
-                                        Dim Ys As String = ((CSng(CY) - (11 * DimQuota)).ToString).Replace(",", ".")
+                                        Dim Ys As String = ((Convert.ToDouble(CY) - (11 * DimQuota)).ToString).Replace(",", ".")
                                         Dim Xe As String = ((Convert.ToDouble(CX) + (0.7 * DimQuota)).ToString).Replace(",", ".")
                                         .WriteLine(Ys)
                                         .WriteLine("20")
@@ -283,12 +283,13 @@ Partial Public Class FrmMenu
                         ' With the preference set, the file opens in the program stored in the
                         ' preferences; otherwise it opens with the Windows default for .dxf.
                         If AprientroTAFM = True Then
-                            Process.Start(ApriAssociazioneDXF, saveDXF.FileName)
+                            Process.Start(ApriAssociazioneDXF, """" & saveDXF.FileName & """")
                         Else
                             Process.Start(saveDXF.FileName)
                         End If
                     End If
                 End With
+                End Using
             End With
         End Using
 

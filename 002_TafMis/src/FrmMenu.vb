@@ -251,7 +251,7 @@ Partial Public Class FrmMenu
     End Function
 
     Private Sub CalcolaTollToolStripButton_Click(sender As Object, e As EventArgs) Handles CalcolaTollToolStripButton.Click
-        If DistRilToolStripTextBox.Text = "" Then
+        If Not IsNumeric(DistRilToolStripTextBox.Text) Then
             MessageBox.Show("Inserire nei rispettivi campi le distanze richieste", "Distanze non valide", MessageBoxButtons.OK)
             DistRilToolStripTextBox.Focus()
             Exit Sub
@@ -266,7 +266,7 @@ Partial Public Class FrmMenu
     End Sub
 
     Private Sub DistRilToolStripTextBox_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles DistRilToolStripTextBox.Validating
-        If DistRilToolStripTextBox.Text <> "" Then
+        If IsNumeric(DistRilToolStripTextBox.Text) Then
             DistRilToolStripTextBox.Text = FormatNumber(DistRilToolStripTextBox.Text, 3, TriState.UseDefault, TriState.UseDefault, TriState.True)
         End If
     End Sub

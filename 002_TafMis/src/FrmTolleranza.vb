@@ -8,7 +8,7 @@ Public Class FrmTolleranza
         Dim Differenza As Decimal
         Dim Tolleranza As Decimal
         Dim est As Boolean
-        If DistRilevataTextBox.Text = "" Or DistMisurataTextBox.Text = "" Then
+        If Not IsNumeric(DistRilevataTextBox.Text) Or Not IsNumeric(DistMisurataTextBox.Text) Then
             MessageBox.Show("Inserire nei rispettivi campi le distanze richieste",
                           "Distanze non valide",
                           MessageBoxButtons.OK)
@@ -128,11 +128,11 @@ Public Class FrmTolleranza
 
         TxtBox = DirectCast(sender, TextBox)
 
-        If String.IsNullOrEmpty(TxtBox.Text) Then
+        If Not IsNumeric(TxtBox.Text) Then
             e.Cancel = False
             Exit Sub
         End If
-        ' An empty field is left untouched so the click handler's empty check still catches it.
+        ' An empty or unreadable field is left untouched so the click handler's check still catches it.
         ' Otherwise the value is reformatted to three decimals with digit grouping.
         Me.DistRilevataTextBox.Text = FormatNumber(TxtBox.Text,
                                                    3, TriState.UseDefault, TriState.UseDefault, TriState.True)
@@ -143,7 +143,7 @@ Public Class FrmTolleranza
     Private Sub DistMisurataTextBox_Validating(sender As Object, e As CancelEventArgs) Handles DistMisurataTextBox.Validating
         Dim TxtBox As TextBox
         TxtBox = DirectCast(sender, TextBox)
-        If String.IsNullOrEmpty(TxtBox.Text) Then
+        If Not IsNumeric(TxtBox.Text) Then
             e.Cancel = False
             Exit Sub
         End If
