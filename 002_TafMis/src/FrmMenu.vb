@@ -571,7 +571,7 @@ Partial Public Class FrmMenu
                         Dim xy() As Double = coordinate(punto.Cells(3).Value)
                         scrivi({0, "POINT", 8, "PUNTI", 6, "BYLAYER", 10, numero(xy(0)), 20, numero(xy(1)), 30, "0.0000"})
                         If CkBNomep.Checked Then testo("NOMI", xy(0) + 0.71 * DimQuota, xy(1) + 0.7 * DimQuota, punto.Cells(3).Value)
-                        If CkBDescrp.Checked Then testo("DESCRIZIONI", xy(0) + 0.71 * DimQuota, xy(1) - (0.7 * DimQuota + CSng(ScalaSimbolo.Replace(".", ","))), punto.Cells(7).Value)
+                        If CkBDescrp.Checked Then testo("DESCRIZIONI", xy(0) + 0.71 * DimQuota, xy(1) - (0.7 * DimQuota + Val(ScalaSimbolo)), punto.Cells(7).Value)
                     Next
                 End If
                 Dim ditte = DGVDitta.SelectedRows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(2).Value)).ToList
