@@ -31,10 +31,7 @@ Public Class Ambiente
             File.Copy(Path.Combine(Cartella, nome), Path.Combine(Pubblicati, nome))
         Next
         StandIn = Process.Start(New ProcessStartInfo("mono", String.Format("""{0}"" 8391 ""{1}"" ""{2}""", Path.Combine(Cartella, "StandIn.exe"), Dati, Pubblicati)) With {.UseShellExecute = False})
-        For tentativo = 1 To 50
-            If TafMis.MainModule.Scarica("http://127.0.0.1:8391/Versione.txt") <> "False" Then Exit For
-            Threading.Thread.Sleep(200)
-        Next
+        Attendi(Function() TafMis.MainModule.Scarica("http://127.0.0.1:8391/Versione.txt") <> "False")
     End Sub
 
     Public Shared ReadOnly Dati As String = Path.GetFullPath(Path.Combine(Cartella, "..", "stubs", "data"))

@@ -3,6 +3,16 @@
 ''' </summary>
 Public Module Avvio
 
+    ''' <summary>
+    ''' Waits, twenty seconds at most, for what another process does.
+    ''' </summary>
+    Public Sub Attendi(fatto As Func(Of Boolean))
+        For attesa = 1 To 100
+            If fatto() Then Exit Sub
+            Threading.Thread.Sleep(200)
+        Next
+    End Sub
+
     Public Function Apri(Optional provincia As String = "ANCONA", Optional comune As String = Nothing) As TafMis.FrmMenu
         Dim menu As New TafMis.FrmMenu
         menu.Show()

@@ -92,10 +92,7 @@ Public Class ElencoPFTest
         Finally
             File.WriteAllLines(prefPath, pref)
         End Try
-        For attesa = 1 To 50
-            If File.Exists(apri & ".arg") AndAlso New FileInfo(apri & ".arg").Length > 0 Then Exit For
-            Threading.Thread.Sleep(100)
-        Next
+        Attendi(Function() File.Exists(apri & ".arg") AndAlso New FileInfo(apri & ".arg").Length > 0)
         Assert.Equal({dxf}, File.ReadAllLines(apri & ".arg"))
         Dim coppie = CoppieDXF(dxf)
         Assert.Equal("0.2", coppie(coppie.FindIndex(Function(c) c.Valore = "$TEXTSIZE") + 1).Valore)

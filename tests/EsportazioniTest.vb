@@ -56,10 +56,7 @@ Public Class EsportazioniTest
             Using dialoghi As New Dialoghi()
                 menu.StampaPFToolStripMenuItem.PerformClick()
             End Using
-            For attesa = 1 To 100
-                If Directory.Exists(pdf) AndAlso Directory.GetFiles(pdf).Length > prima Then Exit For
-                Threading.Thread.Sleep(200)
-            Next
+            Attendi(Function() Directory.Exists(pdf) AndAlso Directory.GetFiles(pdf).Length > prima)
             Assert.Equal(prima + 1, Directory.GetFiles(pdf).Length)
         End Using
     End Sub

@@ -119,7 +119,7 @@ Public Class FrmAutoAggiornamento
             AddHandler AggiornamentoDXF.DownloadProgressChanged, AddressOf AggiornamentoDXF_DownloadProgressChanged
             AddHandler AggiornamentoDXF.DownloadFileCompleted, AddressOf AggDXFCompletato
             Try
-                AggiornamentoDXF.DownloadFileAsync(New Uri(linkDXF), Application.StartupPath & "\BasePF.dxf" & ".tmp", Application.StartupPath & "\BasePF.dxf")
+                AggiornamentoDXF.DownloadFileAsync(New Uri(linkDXF), Application.StartupPath & "\BasePF.dxf.tmp", Application.StartupPath & "\BasePF.dxf")
             Catch ex As Exception
                 MsgBox(vbCrLf & ex.Message)
             End Try
@@ -129,7 +129,7 @@ Public Class FrmAutoAggiornamento
             AddHandler AggiornamentoLinkTM.DownloadProgressChanged, AddressOf AggiornamentoLinkTM_DownloadProgressChanged
             AddHandler AggiornamentoLinkTM.DownloadFileCompleted, AddressOf AggLinkTMCompletato
             Try
-                AggiornamentoLinkTM.DownloadFileAsync(New Uri(LinkLinkTM), Application.StartupPath & "\Link_Catastali_Provincie.dat" & ".tmp", Application.StartupPath & "\Link_Catastali_Provincie.dat")
+                AggiornamentoLinkTM.DownloadFileAsync(New Uri(LinkLinkTM), Application.StartupPath & "\Link_Catastali_Provincie.dat.tmp", Application.StartupPath & "\Link_Catastali_Provincie.dat")
             Catch ex As Exception
                 MsgBox(vbCrLf & ex.Message)
             End Try
@@ -139,7 +139,7 @@ Public Class FrmAutoAggiornamento
             AddHandler AggiornamentoUpdate.DownloadProgressChanged, AddressOf AggiornamentoUpdate_DownloadProgressChanged
             AddHandler AggiornamentoUpdate.DownloadFileCompleted, AddressOf AggUpdateCompletato
             Try
-                AggiornamentoUpdate.DownloadFileAsync(New Uri(linkUpdate), DirAggiornamento & "\Update.exe" & ".tmp", DirAggiornamento & "\Update.exe")
+                AggiornamentoUpdate.DownloadFileAsync(New Uri(linkUpdate), DirAggiornamento & "\Update.exe.tmp", DirAggiornamento & "\Update.exe")
             Catch ex As Exception
                 MsgBox(vbCrLf & ex.Message)
             End Try
@@ -149,7 +149,7 @@ Public Class FrmAutoAggiornamento
             AddHandler AggiornamentoEXE.DownloadProgressChanged, AddressOf AggiornamentoEXE_DownloadProgressChanged
             AddHandler AggiornamentoEXE.DownloadFileCompleted, AddressOf AggEXECompletato
             Try
-                AggiornamentoEXE.DownloadFileAsync(New Uri(linkEXE), Application.StartupPath & "\TafMis.exe" & ".tmp", Application.StartupPath & "\TafMis.exe")
+                AggiornamentoEXE.DownloadFileAsync(New Uri(linkEXE), Application.StartupPath & "\TafMis.exe.tmp", Application.StartupPath & "\TafMis.exe")
             Catch ex As Exception
                 MsgBox(vbCrLf & ex.Message)
             End Try
