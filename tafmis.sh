@@ -42,8 +42,8 @@ case "${1:-}" in
         ;;
     avvia)
         installa
-        dotnet build 002_TafMis/src/TafMis.vbproj
-        dotnet build 001_Update/src/Update.vbproj
+        dotnet build TafMis/TafMis.vbproj
+        dotnet build Update/Update.vbproj
         cartelle
         schermo
         # Update opens only while a process named TafMis runs: the runtime under that name runs it.
