@@ -1,6 +1,45 @@
 Partial Class FrmMenu
     Inherits System.Windows.Forms.Form
 
+    Friend WithEvents EMPTabPage As System.Windows.Forms.TabPage
+    Friend WithEvents EMPToolStrip As System.Windows.Forms.ToolStrip
+    Friend WithEvents TSBAprifile As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSBEsportaDXF As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSTCartFileEMP As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents TSBDeseleziona As System.Windows.Forms.ToolStripButton
+    Friend WithEvents GBParticelle As System.Windows.Forms.GroupBox
+    Friend WithEvents DGVElePart As System.Windows.Forms.DataGridView
+    Friend WithEvents GBContorni As System.Windows.Forms.GroupBox
+    Friend WithEvents DGVContorni As System.Windows.Forms.DataGridView
+    Friend WithEvents GBDitta As System.Windows.Forms.GroupBox
+    Friend WithEvents DGVDitta As System.Windows.Forms.DataGridView
+    Friend WithEvents LblNotaDitta As System.Windows.Forms.Label
+    Friend WithEvents GBRiga0 As System.Windows.Forms.GroupBox
+    Friend WithEvents LblCodiceUni As System.Windows.Forms.Label
+    Friend WithEvents TxtBCodUnivoco As System.Windows.Forms.TextBox
+    Friend WithEvents LblCodFiscTec As System.Windows.Forms.Label
+    Friend WithEvents TxtBCodFiscTec As System.Windows.Forms.TextBox
+    Friend WithEvents LblTipo As System.Windows.Forms.Label
+    Friend WithEvents TxtBTipo As System.Windows.Forms.TextBox
+    Friend WithEvents LblProvincia As System.Windows.Forms.Label
+    Friend WithEvents TxtBProv As System.Windows.Forms.TextBox
+    Friend WithEvents LblMappali As System.Windows.Forms.Label
+    Friend WithEvents TxtBMappali As System.Windows.Forms.TextBox
+    Friend WithEvents LblFoglio As System.Windows.Forms.Label
+    Friend WithEvents TxtBFoglio As System.Windows.Forms.TextBox
+    Friend WithEvents LblCodComune As System.Windows.Forms.Label
+    Friend WithEvents TxtBCodComune As System.Windows.Forms.TextBox
+    Friend WithEvents LblProtocollo As System.Windows.Forms.Label
+    Friend WithEvents TxtBProtocollo As System.Windows.Forms.TextBox
+    Friend WithEvents LblData As System.Windows.Forms.Label
+    Friend WithEvents TxtBData As System.Windows.Forms.TextBox
+    Friend WithEvents DGVFileEMP As System.Windows.Forms.DataGridView
+    Friend WithEvents GBDatiInqu As System.Windows.Forms.GroupBox
+    Friend WithEvents LblsScalaOrig As System.Windows.Forms.Label
+    Friend WithEvents TxtBScalaOrig As System.Windows.Forms.TextBox
+    Friend WithEvents LblDistorsione As System.Windows.Forms.Label
+    Friend WithEvents TxtBDistors As System.Windows.Forms.TextBox
+    Friend WithEvents LblFattS As System.Windows.Forms.Label
     Friend WithEvents TxtBFattS As System.Windows.Forms.TextBox
     Friend WithEvents LblInqE As System.Windows.Forms.Label
     Friend WithEvents TxtBInqE As System.Windows.Forms.TextBox
@@ -26,16 +65,8 @@ Partial Class FrmMenu
     Friend WithEvents ButDesDitta As System.Windows.Forms.Button
     Friend WithEvents GBdesRigheTab As System.Windows.Forms.GroupBox
     Friend WithEvents RBDesTutto As System.Windows.Forms.RadioButton
-    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents TSCScalaDXF As System.Windows.Forms.ToolStripComboBox
-    Friend WithEvents TSLScalaDXF As System.Windows.Forms.ToolStripLabel
     Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents TSBImportaMono As System.Windows.Forms.ToolStripButton
-    Friend WithEvents AggiornaArchiviPregeoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents LblZona As System.Windows.Forms.Label
     Friend WithEvents TxtZona As System.Windows.Forms.TextBox
     Friend WithEvents Tcat As System.Windows.Forms.DataGridViewTextBoxColumn
@@ -54,7 +85,6 @@ Partial Class FrmMenu
     Friend WithEvents RDom As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents RAgr As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents NatS As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents ConfigurazionePregeoconfigToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents NRiga As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents TRiga As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents TPunto As System.Windows.Forms.DataGridViewTextBoxColumn
