@@ -1,6 +1,5 @@
 Imports System.Data.OleDb
 Imports System.Data.SqlClient
-Imports CronekDXF
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Public Class FrmMenu
