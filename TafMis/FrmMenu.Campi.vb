@@ -10,10 +10,7 @@ Partial Public Class FrmMenu
 
     'Richiesto da Progettazione Windows Form
 
-    ''' <summary>
-    ''' The folder of the executable, not a per-user data folder.
-    ''' </summary>
-    Private ReadOnly dirApplicationData As String = Application.StartupPath
+    Private ReadOnly dirProgramma As String = Application.StartupPath
 
     ''' <summary>
     ''' Declared without As, so the field is typed Object and its members are late-bound; this needs

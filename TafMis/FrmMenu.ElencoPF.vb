@@ -15,16 +15,16 @@ Partial Public Class FrmMenu
         SelectedRecord = ElencoTAFDataGridView.Rows.GetRowCount(DataGridViewElementStates.Selected)
         NumRecord = ElencoTAFDataGridView.Rows.Count
 
-        Dim Est, FN, Alt, NomeFilem, NomeFilecv As String
+        Dim Est, FN, Alt, NomeFilem, Foglio As String
         Dim LivDXF As Integer
-        Dim CodFoglio As String
+        Dim CodComune As String
         Dim DimNome As Single
         Dim DimQuota, DimDescr As Single
         Dim CX, CY, A As Decimal
         Dim strNumPF As String
         Dim PL As Integer
         'Reading Preferences.tfm
-        Dim Pref() As String = System.IO.File.ReadAllLines(dirApplicationData & "\Preferenze.tfm")
+        Dim Pref() As String = System.IO.File.ReadAllLines(dirProgramma & "\Preferenze.tfm")
         Dim percorsoEsportazioneDXF As String = Pref(3)
         Dim ScalaDxf As Integer
 
@@ -171,10 +171,10 @@ Partial Public Class FrmMenu
                                         .WriteLine("40")
                                         .WriteLine(ScalaSimbolo)
                                         .WriteLine("1")
-                                        CodFoglio = ElencoTAFDataGridView.Rows.Item(riga).Cells(0).Value
-                                        NomeFilecv = ElencoTAFDataGridView.Rows.Item(riga).Cells(1).Value
+                                        CodComune = ElencoTAFDataGridView.Rows.Item(riga).Cells(0).Value
+                                        Foglio = ElencoTAFDataGridView.Rows.Item(riga).Cells(1).Value
                                         strNumPF = ElencoTAFDataGridView.Rows.Item(riga).Cells(2).Value
-                                        .WriteLine(strNumPF & "/" & NomeFilecv & "/" & CodFoglio)
+                                        .WriteLine(strNumPF & "/" & Foglio & "/" & CodComune)
                                         LivDXF = LivDXF + 1
                                         .WriteLine("7")
                                         .WriteLine("STANDARD")
@@ -196,15 +196,15 @@ Partial Public Class FrmMenu
                                         .WriteLine("10")
                                         ' The text height is written with a dot, which Val reads
                                         ' whatever the culture.
-                                        Dim Xs As Single = Val(ScalaSimbolo)
-                                        Dim Ys As String = ((Convert.ToDouble(CY) + (0.71 * DimQuota)).ToString).Replace(",", ".")
+                                        Dim AltezzaTesto As Single = Val(ScalaSimbolo)
+                                        Dim Xs As String = ((Convert.ToDouble(CY) + (0.71 * DimQuota)).ToString).Replace(",", ".")
                                         ' The description sits below the point by the label offset
                                         ' plus one text height. At scale index 2 this is 0.7 × 0.5
                                         ' + 0.75 = 1.1 below.
-                                        Dim Xe As String = ((Convert.ToDouble(CX) - ((0.7 * DimQuota) + Xs)).ToString).Replace(",", ".")
-                                        .WriteLine(Ys)
+                                        Dim Ys As String = ((Convert.ToDouble(CX) - ((0.7 * DimQuota) + AltezzaTesto)).ToString).Replace(",", ".")
+                                        .WriteLine(Xs)
                                         .WriteLine("20")
-                                        .WriteLine(Xe)
+                                        .WriteLine(Ys)
                                         .WriteLine("30")
                                         .WriteLine("0.0000")
                                         .WriteLine("40")
@@ -239,11 +239,11 @@ Partial Public Class FrmMenu
                                         ' The height text sits to the left of the point. At scale
                                         ' index 2, X moves back by 11 × 0.5 = 5.5 and Y up by
                                         ' 0.35.
-                                        Dim Ys As String = ((Convert.ToDouble(CY) - (11 * DimQuota)).ToString).Replace(",", ".")
-                                        Dim Xe As String = ((Convert.ToDouble(CX) + (0.7 * DimQuota)).ToString).Replace(",", ".")
-                                        .WriteLine(Ys)
+                                        Dim Xs As String = ((Convert.ToDouble(CY) - (11 * DimQuota)).ToString).Replace(",", ".")
+                                        Dim Ys As String = ((Convert.ToDouble(CX) + (0.7 * DimQuota)).ToString).Replace(",", ".")
+                                        .WriteLine(Xs)
                                         .WriteLine("20")
-                                        .WriteLine(Xe)
+                                        .WriteLine(Ys)
                                         .WriteLine("30")
                                         .WriteLine("0.0000")
                                         .WriteLine("40")
@@ -346,19 +346,19 @@ Partial Public Class FrmMenu
     ''' Name of an export of the listed points: zone and commune code, or the province.
     ''' </summary>
     Private Function NomeFileEsportazione(estensione As String) As String
-        Dim NomeFilem, CodComune, Provincia, Zona As String
-        ' A slash in the zone name would be taken as a folder separator in the file name, so it
+        Dim NomeFilem, CodComune, Provincia, Comune As String
+        ' A slash in the commune's name would be taken as a folder separator in the file name, so it
         ' becomes a dash.
-        Zona = Replace(ComuneToolStripComboBox.ComboBox.SelectedItem(1), "/", "-")
+        Comune = Replace(ComuneToolStripComboBox.ComboBox.SelectedItem(1), "/", "-")
         CodComune = CodiceComuneToolStripComboBox.ComboBox.SelectedItem(4)
         Provincia = StrConv(ProvincieToolStripComboBox.ComboBox.SelectedItem(1), VbStrConv.ProperCase)
 
-        ' The whole-province entry names the file after the province instead of zone and commune
+        ' The whole-province entry names the file after the province instead of commune and its
         ' code.
-        If Zona = "Intera provincia" Then
+        If Comune = "Intera provincia" Then
             NomeFilem = String.Format("Provincia_{0}.{1}", Provincia, estensione)
         Else
-            NomeFilem = String.Format("{0}-{1}.{2}", Zona, CodComune, estensione)
+            NomeFilem = String.Format("{0}-{1}.{2}", Comune, CodComune, estensione)
             NomeFilem = Replace(NomeFilem, " ", "_")
         End If
         Return NomeFilem
@@ -417,8 +417,8 @@ Partial Public Class FrmMenu
     End Sub
 
     Private Sub RicercaMisurateToolStripButton_Click(sender As Object, e As EventArgs) Handles RicercaMisurateToolStripButton.Click
-        Dim lista As New List(Of String)
-        Dim list As New List(Of String)
+        Dim chiavi As New List(Of String)
+        Dim coppie As New List(Of String)
         Dim nr = ElencoTAFDataGridView.Rows.GetRowCount(DataGridViewElementStates.Selected)
         ' A distance needs a pair, so fewer than two selected points ends the search.
         If nr = 0 Or nr = 1 Then
@@ -441,7 +441,7 @@ Partial Public Class FrmMenu
             ' its "PF" prefix, right-aligned in 5, plus a space. For example, column 1 "0120" and
             ' column 2 "PF07" give "   12 ", " " and "    7 ". Non-numeric parts throw in
             ' Convert.ToInt32.
-            lista.Add(riga.Cells(0).Value.ToString.PadRight(5) & Convert.ToInt32(Strings.Left(riga.Cells(1).Value, 3)).ToString.PadLeft(5).PadRight(6) & Replace(Strings.Right(riga.Cells(1).Value, 1), "0", " ") & Convert.ToInt32(riga.Cells(2).Value.ToString.Replace("PF", "")).ToString.PadLeft(5).PadRight(6))
+            chiavi.Add(riga.Cells(0).Value.ToString.PadRight(5) & Convert.ToInt32(Strings.Left(riga.Cells(1).Value, 3)).ToString.PadLeft(5).PadRight(6) & Replace(Strings.Right(riga.Cells(1).Value, 1), "0", " ") & Convert.ToInt32(riga.Cells(2).Value.ToString.Replace("PF", "")).ToString.PadLeft(5).PadRight(6))
         Next
 
         ' Every unordered pair of selected points is listed once, first key before second. Four
@@ -450,7 +450,7 @@ Partial Public Class FrmMenu
         Dim m As Integer = n + 1
         Dim ultimo As Integer = nr - 1
         Do Until m > ultimo
-            list.Add(lista(n) & "-" & lista(m))
+            coppie.Add(chiavi(n) & "-" & chiavi(m))
             If m = ultimo Then ' se sono nell'ultimo PF
                 n = n + 1
                 m = n + 1
@@ -462,7 +462,7 @@ Partial Public Class FrmMenu
         DistRilToolStripTextBox.Enabled = True
         ZonaToolStripComboBox.Enabled = True
         CalcolaTollToolStripButton.Enabled = True
-        RicercaMisurate(list)
+        RicercaMisurate(coppie)
     End Sub
 
     Private Sub ElencoTAFDataGridView_RowHeaderMouseDoubleClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles ElencoTAFDataGridView.RowHeaderMouseDoubleClick
@@ -476,22 +476,20 @@ Partial Public Class FrmMenu
         Static PreferenceLines() As String = Nothing
         If IsNothing(PreferenceLines) Then
             'reading from default location
-            PreferenceLines = System.IO.File.ReadAllLines(dirApplicationData & "\Preferenze.tfm")
+            PreferenceLines = System.IO.File.ReadAllLines(dirProgramma & "\Preferenze.tfm")
         End If
         Dim percorsoMonografie As String = PreferenceLines(16)
 
         Dim wb As WebBrowser = CType(sender, WebBrowser)
 
-        Dim currentRowIndex As Integer = ElencoTAFDataGridView.CurrentRow.Index
+        Dim selRow = ElencoTAFDataGridView.CurrentRow
 
-        Dim selRow = ElencoTAFDataGridView.Rows.Item(currentRowIndex)
-
-        Dim Zona As String = selRow.Cells(0).Value.ToString
+        Dim CodComune As String = selRow.Cells(0).Value.ToString
         Dim Foglio As String = selRow.Cells(1).Value.ToString
         ' The two characters after the "PF" prefix, e.g. "PF07" gives "07". A code shorter than
         ' four characters throws.
         Dim PF As String = selRow.Cells(2).Value.ToString.Substring(2, 2)
-        Dim nomefile As String = Zona & "-" & Foglio & "-" & PF
+        Dim nomefile As String = CodComune & "-" & Foglio & "-" & PF
         Dim Comune As String = ComuneToolStripComboBox.ComboBox.SelectedItem(1)
 
         Dim flagNoAnchor As Boolean = True
@@ -499,18 +497,18 @@ Partial Public Class FrmMenu
         For Each lnk As HtmlElement In wb.Document.Links
             Dim link As String = lnk.GetAttribute("href")
 
-            ' A link matches when its href contains "namefile=" followed by zone, sheet and PF.
+            ' A link matches when its href contains "namefile=" followed by commune code, sheet and PF.
             ' The first match that is saved ends the search.
             If link.Contains("namefile=" & nomefile) Then
                 flagNoAnchor = False
                 Using salvaPDF As New SaveFileDialog
                     With salvaPDF
-                        .Title = "Salvataggio monografia PF" & PF & "/" & Foglio & "/" & Zona
+                        .Title = "Salvataggio monografia PF" & PF & "/" & Foglio & "/" & CodComune
                         .DefaultExt = "PDF"
                         .AddExtension = True
                         .InitialDirectory = percorsoMonografie 'percorso delle preferenze
                         .Filter = "file pdf|*.pdf"
-                        .FileName = Zona & "-" & Foglio & "-" & PF
+                        .FileName = CodComune & "-" & Foglio & "-" & PF
                         .OverwritePrompt = True
 
                         ' Cancelling the save leaves the loop. Because the link was already found,
@@ -549,7 +547,7 @@ Partial Public Class FrmMenu
         ' from the grid.
         If flagNoAnchor Then
             If ComuneToolStripComboBox.ComboBox.SelectedItem(1) = "Intera provincia" Then
-                MessageBox.Show("Il " & "PF" & PF & " del foglio " & Foglio & " del Comune con codice " & Zona & " è senza monografia", "Download monografia PF", MessageBoxButtons.OK)
+                MessageBox.Show("Il " & "PF" & PF & " del foglio " & Foglio & " del Comune con codice " & CodComune & " è senza monografia", "Download monografia PF", MessageBoxButtons.OK)
             Else
                 MessageBox.Show("Il " & "PF" & PF & " del foglio " & Foglio & " del Comune di " & Comune & " è senza monografia", "Download monografia PF", MessageBoxButtons.OK)
             End If
@@ -627,10 +625,10 @@ Partial Public Class FrmMenu
             ' Column 3 goes to the X coordinate box and column 4 to the Y box, each with three
             ' decimals.
             If IsNumeric(ElencoTAFDataGridView.Rows.Item(selRow).Cells(3).Value) Then
-                Dim PFEst As Decimal = Decimal.Parse(ElencoTAFDataGridView.Rows.Item(selRow).Cells(3).Value)
-                Dim PFNord As Decimal = Decimal.Parse(ElencoTAFDataGridView.Rows.Item(selRow).Cells(4).Value)
-                CoordXToolStripText.text = FormatNumber(PFEst, 3, TriState.True, TriState.False, TriState.True)
-                CoordYToolStripText.text = FormatNumber(PFNord, 3, TriState.True, TriState.False, TriState.True)
+                Dim PFNord As Decimal = Decimal.Parse(ElencoTAFDataGridView.Rows.Item(selRow).Cells(3).Value)
+                Dim PFEst As Decimal = Decimal.Parse(ElencoTAFDataGridView.Rows.Item(selRow).Cells(4).Value)
+                CoordXToolStripText.text = FormatNumber(PFNord, 3, TriState.True, TriState.False, TriState.True)
+                CoordYToolStripText.text = FormatNumber(PFEst, 3, TriState.True, TriState.False, TriState.True)
             End If
 
         End If

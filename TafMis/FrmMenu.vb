@@ -64,7 +64,7 @@ Partial Public Class FrmMenu
         CbBScala.Items.AddRange(ScaleDXF)
         UtenteToolStripLabel.Text = Environment.UserName
         AddHandler DistRilToolStripTextBox.KeyPress, AddressOf mFrmTolleranza.DistRilevataTextBox_KeyPress
-        AggiornaLinkToolStripStatusLabel.Visible = Not IO.File.Exists(dirApplicationData & "\Link_Catastali_Provincie.dat")
+        AggiornaLinkToolStripStatusLabel.Visible = Not IO.File.Exists(dirProgramma & "\Link_Catastali_Provincie.dat")
         Aggiornaicone()
     End Sub
 
@@ -111,7 +111,7 @@ Partial Public Class FrmMenu
     ''' The dates of the province's TAF and Misurate archives are their file dates.
     ''' </summary>
     Private Sub MostraDateArchivi()
-        Dim Pref() As String = IO.File.ReadAllLines(dirApplicationData & "\Preferenze.tfm")
+        Dim Pref() As String = IO.File.ReadAllLines(dirProgramma & "\Preferenze.tfm")
         If Fileesiste(Pref(0), provfileTAF & ".TAF") Then
             dataTAF = IO.File.GetLastWriteTime(Pref(0) & provfileTAF & ".TAF")
             DataAggTAFToolStripTextBox.Text = dataTAF.ToShortDateString
@@ -140,7 +140,7 @@ Partial Public Class FrmMenu
             MessageBox.Show("Scegliere la provincia e il comune", "Ricerca PF", MessageBoxButtons.OK)
             Exit Sub
         End If
-        Dim Pref() As String = IO.File.ReadAllLines(dirApplicationData & "\Preferenze.tfm")
+        Dim Pref() As String = IO.File.ReadAllLines(dirProgramma & "\Preferenze.tfm")
         If Not Fileesiste(Pref(0), provfileTAF & ".TAF") Then
             MessageBox.Show("L'archivio TAF della provincia di " & NomeP & " non è presente: scaricarlo con Scarica archivi", "Ricerca PF", MessageBoxButtons.OK)
             Exit Sub
@@ -218,8 +218,8 @@ Partial Public Class FrmMenu
     ''' <summary>
     ''' Lists the archived measures of each pair of point keys, found in either order.
     ''' </summary>
-    Public Sub RicercaMisurate(list As List(Of String))
-        Dim Pref() As String = IO.File.ReadAllLines(dirApplicationData & "\Preferenze.tfm")
+    Public Sub RicercaMisurate(coppie As List(Of String))
+        Dim Pref() As String = IO.File.ReadAllLines(dirProgramma & "\Preferenze.tfm")
         ComuneMisToolStripTextBox.Text = ComuneToolStripComboBox.Text
         If Not Fileesiste(Pref(1), provfileMIS & ".mis") Then
             MessageBox.Show("L'archivio Misurate della provincia di " & NomeP & " non è presente: scaricarlo con Scarica archivi", "Ricerca misurate", MessageBoxButtons.OK)
@@ -231,7 +231,7 @@ Partial Public Class FrmMenu
             If c.Length < 4 OrElse c(0).Length <> 37 Then Continue For
             Dim PF1 As String = c(0).Substring(0, 18)
             Dim PF2 As String = c(0).Substring(19, 18)
-            If list.Contains(PF1 & "-" & PF2) OrElse list.Contains(PF2 & "-" & PF1) Then
+            If coppie.Contains(PF1 & "-" & PF2) OrElse coppie.Contains(PF2 & "-" & PF1) Then
                 ElencoMisPFDataGridView.Rows.Add(NomePuntoMisurato(PF1), NomePuntoMisurato(PF2), Double.Parse(c(1), inv), Double.Parse(c(2), inv), c(3))
             End If
         Next
@@ -306,7 +306,7 @@ Partial Public Class FrmMenu
             MessageBox.Show("Selezionare un PF dell'elenco", "Download monografia PF", MessageBoxButtons.OK)
             Exit Sub
         End If
-        Dim Pref() As String = IO.File.ReadAllLines(dirApplicationData & "\Preferenze.tfm")
+        Dim Pref() As String = IO.File.ReadAllLines(dirProgramma & "\Preferenze.tfm")
         Dim riga As DataGridViewRow = ElencoTAFDataGridView.CurrentRow
         Dim wb As New WebBrowser With {.ScriptErrorsSuppressed = True}
         AddHandler wb.DocumentCompleted, AddressOf Wb_DocumentCompleted
@@ -330,7 +330,7 @@ Partial Public Class FrmMenu
     ''' Copies the province's TAF archive and its Misurate archive (as .dis) into the Pregeo folder.
     ''' </summary>
     Private Sub AggiornaArchiviPregeoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AggiornaArchiviPregeoToolStripMenuItem.Click
-        Dim Pref() As String = IO.File.ReadAllLines(dirApplicationData & "\Preferenze.tfm")
+        Dim Pref() As String = IO.File.ReadAllLines(dirProgramma & "\Preferenze.tfm")
         If Pref(2) = "" OrElse Not IO.Directory.Exists(Pref(2)) Then
             MessageBox.Show("Cartella degli archivi Pregeo non configurata", "Archivi Pregeo", MessageBoxButtons.OK)
         ElseIf NomeP = "" OrElse Not Fileesiste(Pref(0), provfileTAF & ".TAF") OrElse Not Fileesiste(Pref(1), provfileMIS & ".mis") Then
@@ -344,12 +344,12 @@ Partial Public Class FrmMenu
     End Sub
 
     Private Sub ConfigurazionePregeoconfigToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ConfigurazionePregeoconfigToolStripMenuItem.Click
-        Dim Pref() As String = IO.File.ReadAllLines(dirApplicationData & "\Preferenze.tfm")
+        Dim Pref() As String = IO.File.ReadAllLines(dirProgramma & "\Preferenze.tfm")
         Using cartella As New FolderBrowserDialog With {.Description = "Cartella degli archivi Pregeo", .SelectedPath = Pref(2)}
             If cartella.ShowDialog() = DialogResult.OK Then
                 Pref(2) = cartella.SelectedPath
                 If Not Pref(2).EndsWith(IO.Path.DirectorySeparatorChar) Then Pref(2) &= IO.Path.DirectorySeparatorChar
-                IO.File.WriteAllLines(dirApplicationData & "\Preferenze.tfm", Pref)
+                IO.File.WriteAllLines(dirProgramma & "\Preferenze.tfm", Pref)
             End If
         End Using
     End Sub
@@ -368,7 +368,7 @@ Partial Public Class FrmMenu
     ''' </summary>
     Private Sub AggiornaToolStripButton_Click(sender As Object, e As EventArgs) Handles AggiornaToolStripButton.Click, AggiornaLinkToolStripStatusLabel.Click
         Try
-            Process.Start(IO.Path.Combine(dirApplicationData, "Update.exe"))
+            Process.Start(IO.Path.Combine(dirProgramma, "Update.exe"))
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -378,7 +378,7 @@ Partial Public Class FrmMenu
     ''' commune's cadastral origin from Comuni.dat.
     ''' </summary>
     Private Sub KmlToolStripButton_Click(sender As Object, e As EventArgs) Handles KmlToolStripButton.Click
-        Dim Pref() As String = IO.File.ReadAllLines(dirApplicationData & "\Preferenze.tfm")
+        Dim Pref() As String = IO.File.ReadAllLines(dirProgramma & "\Preferenze.tfm")
         Dim righe = ElencoTAFDataGridView.Rows.Cast(Of DataGridViewRow).Where(Function(r) r.Selected OrElse ElencoTAFDataGridView.SelectedRows.Count = 0).ToList
         Dim origini = TabellaComuni().Rows.Cast(Of DataRow).ToDictionary(Function(c) CStr(c("Codice")))
         Using saveKML As New SaveFileDialog With {.Title = "Salvataggio file", .DefaultExt = "kml", .AddExtension = True, .InitialDirectory = Pref(3), .FileName = NomeFileEsportazione("kml"), .Filter = "file kml|*.kml"}
@@ -470,7 +470,7 @@ Partial Public Class FrmMenu
     ''' the PNG of the same name beside it.
     ''' </summary>
     Private Sub TSBAprifile_Click(sender As Object, e As EventArgs) Handles TSBAprifile.Click
-        Using apriEMP As New OpenFileDialog With {.Title = "Apertura estratto di mappa", .Filter = "file emp|*.emp|tutti i file|*.*", .InitialDirectory = If(TSTCartFileEMP.Text = "", dirApplicationData, IO.Path.GetDirectoryName(TSTCartFileEMP.Text))}
+        Using apriEMP As New OpenFileDialog With {.Title = "Apertura estratto di mappa", .Filter = "file emp|*.emp|tutti i file|*.*", .InitialDirectory = If(TSTCartFileEMP.Text = "", dirProgramma, IO.Path.GetDirectoryName(TSTCartFileEMP.Text))}
             If apriEMP.ShowDialog() <> DialogResult.OK Then Exit Sub
             TSTCartFileEMP.Text = apriEMP.FileName
         End Using
@@ -542,7 +542,7 @@ Partial Public Class FrmMenu
             MessageBox.Show("Aprire un file EMP", "Salva in DXF", MessageBoxButtons.OK)
             Exit Sub
         End If
-        Dim Pref() As String = IO.File.ReadAllLines(dirApplicationData & "\Preferenze.tfm")
+        Dim Pref() As String = IO.File.ReadAllLines(dirProgramma & "\Preferenze.tfm")
         Dim ScalaSimbolo As String = ""
         Dim DimQuota, DimNome As Single
         DimensioniDXF(If(CbBScala.SelectedIndex <> -1, CbBScala.SelectedIndex, If(TSCScalaDXF.SelectedIndex <> -1, TSCScalaDXF.SelectedIndex, CInt(Pref(11)))), ScalaSimbolo, DimQuota, DimNome)

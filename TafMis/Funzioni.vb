@@ -4,7 +4,7 @@ Imports Microsoft.VisualBasic.FileIO
 Imports System.Security.Cryptography
 Public Module Funzioni
 
-    Dim dirApplicationData As String = Application.StartupPath
+    Dim dirProgramma As String = Application.StartupPath
 
     Dim CartDestArch As Object
     Dim dataAggMisD As Date
