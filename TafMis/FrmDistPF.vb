@@ -16,12 +16,12 @@ Public Class FrmDistPF
 
     Private Sub DistanzaPF(nomeDGV As DataGridView)
         ' Starts at 1 and becomes 2 after the first selected row, so the second row fills point 2.
-        Dim a = 1
+        Dim punto = 1
         Dim NordXPF As Double
         Dim Estyipsilon As Double
         Dim DistanzaPunti As Double
-        Dim coordNordY As Integer
-        Dim coordEstX As Integer
+        Dim colonnaNord As Integer
+        Dim colonnaEst As Integer
         Dim Numerorighe As Integer
         'controllo se è stata inserita una selezione (coordianta) o se è manuale
         If CalManCheckBox.Checked Then
@@ -40,18 +40,18 @@ Public Class FrmDistPF
                 ' list grid, 4 and 5 on the file grid. Reordering those grids' columns moves the
                 ' values read here.
                 If nomeDGV.Name = "ElencoTAFDataGridView" Then
-                    coordNordY = 3
-                    coordEstX = 4
+                    colonnaNord = 3
+                    colonnaEst = 4
                 Else
-                    coordNordY = 4
-                    coordEstX = 5
+                    colonnaNord = 4
+                    colonnaEst = 5
                 End If
 
-                NordXPF = Riga.Cells(coordNordY).Value.ToString
-                Estyipsilon = Riga.Cells(coordEstX).Value.ToString
+                NordXPF = Riga.Cells(colonnaNord).Value.ToString
+                Estyipsilon = Riga.Cells(colonnaEst).Value.ToString
                 ' Which row becomes point 1 does not change the distance, since both differences
                 ' are squared.
-                If a = 1 Then 'assegno il primo punto alla casella di testo del punto1
+                If punto = 1 Then 'assegno il primo punto alla casella di testo del punto1
                     If nomeDGV.Name = "ElencoTAFDataGridView" Then
                         'concateno la label con le rispettive coordinate X,Y
                         CoordPF1Label.Text = "Coordinate: " & Riga.Cells(2).Value.ToString & "/" & Riga.Cells(1).Value.ToString & "/" _
@@ -65,7 +65,7 @@ Public Class FrmDistPF
                     ' raw cell values. For example, 1234.5678 is shown and used as 1234.568.
                     NordPF1TextBox.Text = FormatNumber(NordXPF, 3, , , True)
                     EstPF1TextBox.Text = FormatNumber(Estyipsilon, 3, , , True)
-                    a = 2
+                    punto = 2
                 Else 'assegno il secondo punto alla casella di testo del punto2
                     If nomeDGV.Name = "ElencoTAFDataGridView" Then
                         'concateno la label con le rispettive coordinate X,Y

@@ -19,7 +19,7 @@ Public Class FrmImporta
 
         Dim linesPref() As String = IO.File.ReadAllLines(Application.StartupPath & "\Preferenze.tfm")
         Dim filesTaf As String = linesPref(0)
-        Dim fileSMis As String = linesPref(1)
+        Dim filesMis As String = linesPref(1)
 
 
         Select Case FrmMenu.frmChiamante
@@ -65,9 +65,9 @@ Public Class FrmImporta
     Private Sub OnDownloadCompleteMis(sender As Object, e As System.ComponentModel.AsyncCompletedEventArgs)
         If e.Error Is Nothing Then
             Dim linesPref() As String = IO.File.ReadAllLines(Application.StartupPath & "\Preferenze.tfm")
-            Dim fileSMis As String = linesPref(1)
-            ZipFile.ExtractToDirectory(fileSMis & "dist.zip", fileSMis)
-            My.Computer.FileSystem.DeleteFile(fileSMis & "dist.zip", Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
+            Dim filesMis As String = linesPref(1)
+            ZipFile.ExtractToDirectory(filesMis & "dist.zip", filesMis)
+            My.Computer.FileSystem.DeleteFile(filesMis & "dist.zip", Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
             'fatto correttamente esce
             Call Verifica_date_archivi()
             AggiornaDateTAFMis(dataTAF, dataMis, sigla)
@@ -91,7 +91,7 @@ Public Class FrmImporta
         If e.Error Is Nothing Then
             Dim linesPref() As String = IO.File.ReadAllLines(Application.StartupPath & "\Preferenze.tfm")
             Dim filesTaf As String = linesPref(0)
-            Dim fileSMis As String = linesPref(1)
+            Dim filesMis As String = linesPref(1)
             Dim filesLink As String = linesPref(5)
             ' ExtractToDirectory throws if a file it would write already exists, so the previous
             ' archive is removed first.
@@ -116,7 +116,7 @@ Public Class FrmImporta
             ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls12
             AddHandler secondClient.DownloadProgressChanged, AddressOf ShowDownloadProgressMis
             AddHandler secondClient.DownloadFileCompleted, AddressOf OnDownloadCompleteMis
-            secondClient.DownloadFileAsync(New Uri(LinkMis), fileSMis & "Dist.zip")
+            secondClient.DownloadFileAsync(New Uri(LinkMis), filesMis & "Dist.zip")
 
             'fatto correttamente esce
         ElseIf LblTenT.Text < 3 Then
@@ -184,7 +184,7 @@ Public Class FrmImporta
     ''' The button stays disabled until the import succeeds, and with no control box it is the only
     ''' way to close the form.
     ''' </summary>
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles BtuEsci.Click
+    Private Sub BtuEsci_Click(sender As Object, e As EventArgs) Handles BtuEsci.Click
         Me.LblNotaFineDownload.Visible = False
         Me.BtuEsci.Enabled = False
         Me.Close()

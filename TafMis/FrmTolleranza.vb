@@ -7,7 +7,7 @@ Public Class FrmTolleranza
         Dim DistanzaRilevata As Decimal
         Dim Differenza As Decimal
         Dim Tolleranza As Decimal
-        Dim est As Boolean
+        Dim rientra As Boolean
         If Not IsNumeric(DistRilevataTextBox.Text) Or Not IsNumeric(DistMisurataTextBox.Text) Then
             MessageBox.Show("Inserire nei rispettivi campi le distanze richieste",
                           "Distanze non valide",
@@ -23,12 +23,12 @@ Public Class FrmTolleranza
 
             Tolleranza = CalcolaTolleranza(ZonaComboBox.SelectedIndex, DistanzaRilevata)
             If Differenza <= Tolleranza Then
-                est = True
+                rientra = True
                 ' The sign sits between the tolerance and the difference boxes, so it
                 ' reads "tolerance > difference" when the survey passes.
                 SegnoLabel.Text = ">"
             Else
-                est = False
+                rientra = False
                 SegnoLabel.Text = "<"
             End If
 
@@ -36,7 +36,7 @@ Public Class FrmTolleranza
                                              4, TriState.True, TriState.False, TriState.True)
             DiffTextBox.Text = FormatNumber(Differenza,
                                                 2, TriState.True, TriState.False, TriState.True)
-            If est = True Then
+            If rientra = True Then
                 EsitoTextBox.Text = "Distanza rilevata rientra nella tolleranza"
                 EsitoTextBox.ForeColor = Color.Black
             Else

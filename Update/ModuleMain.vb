@@ -1,6 +1,6 @@
 Public Module ModuleMain
 
-    Private FrmAggionamento As FrmAutoAggiornamento
+    Private FrmAggiornamento As FrmAutoAggiornamento
     Public Sub Main()
         ' Update opens only when exactly one TafMis process is running.
         If Diagnostics.Process.GetProcessesByName("TafMis", My.Computer.Name).Length = 1 Then
