@@ -16,12 +16,6 @@ Public Class FrmImporta
 
     Private Sub FrmImporta_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
-
-        Dim linesPref() As String = IO.File.ReadAllLines(Application.StartupPath & "\Preferenze.tfm")
-        Dim filesTaf As String = linesPref(0)
-        Dim filesMis As String = linesPref(1)
-
-
         Select Case FrmMenu.frmChiamante
             Case "M"
                 nomeprov = FrmMenu.NomeP
@@ -34,8 +28,7 @@ Public Class FrmImporta
                 regione = FrmPreferenze.NomeReg
                 Me.BackColor = Color.Aquamarine
         End Select
-        Dim titolo As String = "Download archivi TAF e Misurate della provincia di " & nomeprov
-        Me.Text = titolo
+        Me.Text = "Download archivi TAF e Misurate della provincia di " & nomeprov
 
         ImportaTafMis()
 
@@ -52,14 +45,13 @@ Public Class FrmImporta
         Dim linesPref() As String = IO.File.ReadAllLines(Application.StartupPath & "\Preferenze.tfm")
         Dim filesTaf As String = linesPref(0)
         Dim filesLink As String = linesPref(5)
-        Dim pathTaf As String = filesTaf
         ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls12
         ' The template receives the archive type as {0} and the province code as {1}.
         Dim LinkTaf As String = String.Format(filesLink, "TAF", sigla)
         Dim client As WebClient = New WebClient
         AddHandler client.DownloadProgressChanged, AddressOf ShowDownloadProgressTaf
         AddHandler client.DownloadFileCompleted, AddressOf OnDownloadCompleteTaf
-        client.DownloadFileAsync(New Uri(LinkTaf), pathTaf & "Taf.zip")
+        client.DownloadFileAsync(New Uri(LinkTaf), filesTaf & "Taf.zip")
 
     End Sub
     Private Sub OnDownloadCompleteMis(sender As Object, e As System.ComponentModel.AsyncCompletedEventArgs)
@@ -101,7 +93,7 @@ Public Class FrmImporta
                     Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs,
                     Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
                 Catch es As Exception
-                    Dim mb As MsgBoxResult = MsgBox(vbNewLine & es.Message)
+                    MsgBox(vbNewLine & es.Message)
                 End Try
             End If
 
@@ -175,9 +167,8 @@ Public Class FrmImporta
         Me.BtuEsci.Enabled = True
         My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Exclamation)
 
-        Dim Testo As String = "Archivi TAF e Misurate importati con successo"
         Me.LblNotaFineDownload.Location = New System.Drawing.Point(167, 45)
-        Me.LblNotaFineDownload.Text = Testo
+        Me.LblNotaFineDownload.Text = "Archivi TAF e Misurate importati con successo"
     End Sub
 
     ''' <summary>
@@ -213,10 +204,8 @@ Public Class FrmImporta
 
             ' Month abbreviations are parsed with the it-IT culture, so the site's Italian month
             ' names must match.
-            Dim dataTafSito As Date = Date.ParseExact(DateTAF, "dd-MMM-yy", New CultureInfo("it-IT")).ToShortDateString()
-            Dim dataMisSito As Date = Date.ParseExact(DateMIS, "dd-MMM-yy", New CultureInfo("it-IT")).ToShortDateString()
-            dataTAF = dataTafSito
-            dataMis = dataMisSito
+            dataTAF = Date.ParseExact(DateTAF, "dd-MMM-yy", New CultureInfo("it-IT"))
+            dataMis = Date.ParseExact(DateMIS, "dd-MMM-yy", New CultureInfo("it-IT"))
 
         End If
     End Sub

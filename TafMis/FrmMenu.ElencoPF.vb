@@ -19,8 +19,8 @@ Partial Public Class FrmMenu
         Dim LivDXF As Integer
         Dim CodComune As String
         Dim DimNome As Single
-        Dim DimQuota, DimDescr As Single
-        Dim CX, CY, A As Decimal
+        Dim DimQuota As Single
+        Dim CX, CY As Decimal
         Dim strNumPF As String
         Dim PL As Integer
         'Reading Preferences.tfm
@@ -58,7 +58,6 @@ Partial Public Class FrmMenu
                 .InitialDirectory = percorsoEsportazioneDXF 'percorso delle preferenze
                 .FileName = NomeFilem
                 .Filter = "file dxf|*.dxf"
-                Dim nomeSalvataggio As String = .FileName
                 If .ShowDialog() = DialogResult.OK Then
                     ' The template is copied over the chosen file first. If the copy fails,
                     ' nothing is written and the export ends.
@@ -518,7 +517,6 @@ Partial Public Class FrmMenu
                             Exit For
                         End If
 
-                        Dim MONO_URL As String = link
                         'download file
                         Try
 
@@ -527,7 +525,7 @@ Partial Public Class FrmMenu
                             ' No credentials, no progress dialog, a 25-second timeout, and
                             ' overwrite allowed, since the save dialog already asked about
                             ' overwriting.
-                            My.Computer.Network.DownloadFile(MONO_URL, .FileName, "", "", False, 25000, True)
+                            My.Computer.Network.DownloadFile(link, .FileName, "", "", False, 25000, True)
                             Process.Start(.FileName)
                             Exit For
                         Catch ex As Exception

@@ -61,7 +61,7 @@ Public Class FrmTolleranza
                     ' Tolerance grows with the surveyed distance, e.g. d = 200 m gives 0.05 +
                     ' 0.0013 × 200 = 0.31 m. Above 300 m it is fixed at 0.45 m, while the
                     ' formula at exactly 300 m gives 0.44 m.
-                    Tolleranza = 0.05 + 0.0013 * (Convert.ToDouble(DistanzaRilevata))
+                    Tolleranza = 0.05 + 0.0013 * DistanzaRilevata
                 End If
 
             Case 1
@@ -70,7 +70,7 @@ Public Class FrmTolleranza
                 Else
                     ' At 300 m this gives 0.05 + 0.0016 × 300 = 0.53 m. Above that it is fixed
                     ' at 0.55 m.
-                    Tolleranza = 0.05 + 0.0016 * (Convert.ToDouble(DistanzaRilevata))
+                    Tolleranza = 0.05 + 0.0016 * DistanzaRilevata
                 End If
 
             Case 2
@@ -79,7 +79,7 @@ Public Class FrmTolleranza
                 Else
                     ' At 300 m this gives 0.05 + 0.002 × 300 = 0.65 m. Above that it is fixed
                     ' at 0.70 m.
-                    Tolleranza = 0.05 + 0.002 * (Convert.ToDouble(DistanzaRilevata))
+                    Tolleranza = 0.05 + 0.002 * DistanzaRilevata
                 End If
 
         End Select

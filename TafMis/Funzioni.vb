@@ -181,8 +181,7 @@ Public Module Funzioni
 
     Function Fileesiste(cartarch As String, nomearch As String) As Boolean
         ' The two parts are joined with no separator, so cartarch must end with a backslash.
-        Dim VarReturn As Boolean = My.Computer.FileSystem.FileExists(cartarch & nomearch)
-        Return VarReturn
+        Return My.Computer.FileSystem.FileExists(cartarch & nomearch)
 
     End Function
 
@@ -200,22 +199,17 @@ Public Module Funzioni
 
     Sub Rettopol(x As Double, y As Double)
 
-        Dim x1 As Double
-        Dim Y1 As Double
-        x1 = x
-        Y1 = y
-
         ' Moduli must run first to set MeridianRadius and PrimeVerticalRadius. With both still 0,
         ' the division yields NaN or Infinity.
-        epsilon = (Math.Abs(x1 * Y1)) / (6 * MeridianRadius * PrimeVerticalRadius)
-        geodetica = Math.Pow(Y1 * Y1 + x1 * x1 - 2 * epsilon * Math.Abs(x1 * Y1), 0.5)
+        epsilon = (Math.Abs(x * y)) / (6 * MeridianRadius * PrimeVerticalRadius)
+        geodetica = Math.Pow(y * y + x * x - 2 * epsilon * Math.Abs(x * y), 0.5)
 
 
-        ' x = 0 is handled here because Y1 / x1 below would divide by zero. The origin point gets
+        ' x = 0 is handled here because y / x below would divide by zero. The origin point gets
         ' azimut 0.
-        Select Case x1
+        Select Case x
 
-            Case 0 : Select Case Y1
+            Case 0 : Select Case y
                 Case 0 : azimut = 0
                 Case Is > 0 : azimut = 0.5 * Math.PI
                 Case Is < 0 : azimut = 1.5 * Math.PI
@@ -227,20 +221,20 @@ Public Module Funzioni
                 ' Atan returns values between -π/2 and π/2, and the checks below shift the result
                 ' into 0 to 2π. With x = -1, y = 1: -π/4 + π = 3π/4. With x = 1, y = -1: -π/4 + 2π
                 ' = 7π/4.
-                azimut = Math.Atan(Y1 / x1 + epsilon * (1 + 2 * (Y1 ^ 2 / x1 ^ 2)))
-                If Y1 = 0 And x1 < 0 Then
+                azimut = Math.Atan(y / x + epsilon * (1 + 2 * (y ^ 2 / x ^ 2)))
+                If y = 0 And x < 0 Then
                     azimut = azimut + Math.PI
                 End If
-                If x1 > 0 And Y1 > 0 Then
+                If x > 0 And y > 0 Then
                     azimut = azimut
                 End If
-                If x1 < 0 And Y1 > 0 Then
+                If x < 0 And y > 0 Then
                     azimut = Math.PI + azimut
                 End If
-                If x1 < 0 And Y1 < 0 Then
+                If x < 0 And y < 0 Then
                     azimut = Math.PI + azimut
                 End If
-                If x1 > 0 And Y1 < 0 Then
+                If x > 0 And y < 0 Then
                     azimut = 2 * Math.PI + azimut
                 End If
 

@@ -34,7 +34,7 @@ Public Class FrmAutoAggiornamento
         Try
             Using wClient As New WebClient
                 Dim StringaVersioni As String = wClient.DownloadString(urlversprog)
-                VersProg = Split(StringaVersioni, ",").ToArray
+                VersProg = Split(StringaVersioni, ",")
             End Using
         Catch ex As Exception
             MsgBox(vbCrLf & ex.Message)
@@ -277,7 +277,7 @@ Public Class FrmAutoAggiornamento
                 StringaVersioni = hashLINKTM & "," & VersProg(3)
         End Select
 
-        Return Split(StringaVersioni, ",").ToArray
+        Return Split(StringaVersioni, ",")
     End Function
 
     Public Function CalcolaHash(pathfile As String)
