@@ -23,7 +23,7 @@ Partial Public Class FrmMenu
         Dim CX, CY As Decimal
         Dim strNumPF As String
         Dim PL As Integer
-        'Reading Preferences.tfm
+        'Reading Preferenze.tfm
         Dim Pref() As String = System.IO.File.ReadAllLines(dirProgramma & "\Preferenze.tfm")
         Dim percorsoEsportazioneDXF As String = Pref(3)
         Dim ScalaDxf As Integer

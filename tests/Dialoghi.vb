@@ -1,5 +1,5 @@
 ''' <summary>
-''' Answers, one after another, the modal windows that a job opens while it runs, and keeps what
+''' Answers, one after another, the modal windows that a command opens while it runs, and keeps what
 ''' each said (a message box's text, else the window's title).
 ''' </summary>
 Public Class Dialoghi
@@ -15,7 +15,7 @@ Public Class Dialoghi
     ''' is closed with OK.
     ''' </summary>
     Public Sub New(ParamArray risposte() As Func(Of Form, Boolean))
-        ' As in the program, what a job starts in the background comes back to this thread.
+        ' As in the program, what a command starts in the background comes back to this thread.
         Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext)
         For Each risposta In risposte
             Me.Risposte.Enqueue(risposta)
