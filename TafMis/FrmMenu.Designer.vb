@@ -459,6 +459,7 @@ Partial Class FrmMenu
         'GestPFToolStrip
         '
         Me.GestPFToolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ProvinciaToolStripLabel, Me.ProvincieToolStripComboBox, Me.AggiornaToolStripButton1, Me.ToolStripSeparator1, Me.ComuneToolStripLabel, Me.ComuneToolStripComboBox, Me.CodiceComuneToolStripComboBox, Me.ToolStripSeparator2, Me.FiltroToolStripLabel, Me.SelezioneRicercaToolStripComboBox, Me.ConfermaToolStripButton, Me.ToolStripSeparator5, Me.DeselezionaToolStripButton, Me.TSBImportaMono, Me.RicercaMisurateToolStripButton, Me.ToolStripSeparator3, Me.DataAggToolStripLabel, Me.DataAggTAFToolStripTextBox, Me.DataAggMisToolStripLabel, Me.DataAggMisToolStripTextBox})
+        Me.GestPFToolStrip.LayoutStyle = System.Windows.Forms.ToolStripLayoutStyle.Flow
         Me.GestPFToolStrip.Location = New System.Drawing.Point(0, 0)
         Me.GestPFToolStrip.Name = "GestPFToolStrip"
         Me.GestPFToolStrip.Size = New System.Drawing.Size(1250, 25)

@@ -603,10 +603,10 @@ Partial Public Class FrmMenu
         ElencoTAFDataGridView.ClearSelection()
     End Sub
 
-    Private Sub ElencoMisPFDataGridView_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles ElencoMisPFDataGridView.CellContentDoubleClick
+    Private Sub ElencoMisPFDataGridView_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles ElencoMisPFDataGridView.CellDoubleClick
         Dim selRow As Integer = e.RowIndex
         ' Only a numeric distance opens the tolerance window, shown with three decimals.
-        If IsNumeric(ElencoMisPFDataGridView.Rows.Item(selRow).Cells(2).Value) Then
+        If selRow >= 0 AndAlso IsNumeric(ElencoMisPFDataGridView.Rows.Item(selRow).Cells(2).Value) Then
             Dim distmis As Decimal = Decimal.Parse(ElencoMisPFDataGridView.Rows.Item(selRow).Cells(2).Value)
             FrmTolleranza.DistMisurataTextBox.Text = FormatNumber(distmis, 3, TriState.True, TriState.False, TriState.True)
             FrmTolleranza.ShowDialog()
@@ -615,10 +615,10 @@ Partial Public Class FrmMenu
 
     End Sub
 
-    Private Sub ElencoTAFDataGridView_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles ElencoTAFDataGridView.CellContentDoubleClick
+    Private Sub ElencoTAFDataGridView_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles ElencoTAFDataGridView.CellDoubleClick
         Dim selRow As Integer
         'nel caso si sia configurata la vista kilometrica
-        If SelezioneRicercaToolStripComboBox.SelectedIndex = 6 Then
+        If SelezioneRicercaToolStripComboBox.SelectedIndex = 6 AndAlso e.RowIndex >= 0 Then
             selRow = e.RowIndex
             ' Column 3 goes to the X coordinate box and column 4 to the Y box, each with three
             ' decimals.

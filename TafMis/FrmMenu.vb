@@ -66,6 +66,12 @@ Partial Public Class FrmMenu
         AddHandler DistRilToolStripTextBox.KeyPress, AddressOf mFrmTolleranza.DistRilevataTextBox_KeyPress
         AggiornaLinkToolStripStatusLabel.Visible = Not IO.File.Exists(dirProgramma & "\Link_Catastali_Provincie.dat")
         Aggiornaicone()
+        ' Mono sizes a ToolStripTextBox by the text it has when the strip is laid out: an empty box
+        ' would have no room to type in, and one filled later would not show its text.
+        For Each casella In {GestPFToolStrip, MisurateToolStrip, EMPToolStrip}.SelectMany(Function(s) s.Items.OfType(Of ToolStripTextBox))
+            casella.Control.MinimumSize = New Size(100, 0)
+            AddHandler casella.TextChanged, Sub(s, ev) CType(s, ToolStripItem).Owner.PerformLayout()
+        Next
     End Sub
 
     Private Sub TSBEsci_Click(sender As Object, e As EventArgs) Handles TSBEsci.Click

@@ -32,6 +32,13 @@ Public Module Avvio
         Return menu
     End Function
 
+    ''' <summary>
+    ''' A double click on a row's cell, as the grid reports it (Mono reports no content double click).
+    ''' </summary>
+    Public Sub DoppioClic(griglia As DataGridView, riga As Integer)
+        GetType(DataGridView).GetMethod("OnCellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(griglia, {New DataGridViewCellEventArgs(2, riga)})
+    End Sub
+
     Public Function Colonna(griglia As DataGridView, indice As Integer) As List(Of String)
         Return griglia.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(indice).Value)).ToList
     End Function

@@ -41,7 +41,8 @@ Public Class ElencoPFTest
                             Return elenco
                         End Function
             Dim filtro = Function() menu.GestPFToolStrip.Items.OfType(Of ToolStripComboBox).First(Function(c) c.Name = "ValoreRicercaOggetto" AndAlso c.Available)
-            Dim testo = Function(nome As String) menu.GestPFToolStrip.Items.OfType(Of ToolStripTextBox).First(Function(c) c.Name = nome AndAlso c.Available)
+            ' A field to type in has room for the text, even when empty.
+            Dim testo = Function(nome As String) menu.GestPFToolStrip.Items.OfType(Of ToolStripTextBox).First(Function(c) c.Name = nome AndAlso c.Available AndAlso c.Width > 0)
             Assert.Equal({"PF01", "PF04"}, cerca(1, Sub() filtro().Text = "0150"))
             Assert.Equal({"PF01", "PF03", "PF04"}, cerca(2, Sub() filtro().Text = "1"))
             Assert.Equal({"PF07"}, cerca(3, Sub() filtro().Text = "3"))
@@ -52,6 +53,10 @@ Public Class ElencoPFTest
                                                                 testo("FattoreY").Text = "-800"
                                                                 testo("LatoQ").Text = "300"
                                                             End Sub))
+            ' In that mode a double click on a point takes its Nord and Est as the centre.
+            menu.SelezioneRicercaToolStripComboBox.SelectedIndex = 6
+            DoppioClic(menu.ElencoTAFDataGridView, 0)
+            Assert.Equal({"1.250,350", "-830,120"}, {testo("FattoreX").Text, testo("FattoreY").Text})
         End Using
     End Sub
 

@@ -39,7 +39,7 @@ Public Class MisurateTest
                                                f.Close()
                                                Return True
                                            End Function)
-                menu.GetType.GetMethod("ElencoMisPFDataGridView_CellContentDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(menu, {griglia, New DataGridViewCellEventArgs(2, 2)})
+                DoppioClic(griglia, 2)
             End Using
             Assert.Equal("233,230", distanza)
 
