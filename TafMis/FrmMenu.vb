@@ -66,11 +66,15 @@ Partial Public Class FrmMenu
         AddHandler DistRilToolStripTextBox.KeyPress, AddressOf mFrmTolleranza.DistRilevataTextBox_KeyPress
         AggiornaLinkToolStripStatusLabel.Visible = Not IO.File.Exists(dirProgramma & "\Link_Catastali_Provincie.dat")
         Aggiornaicone()
-        ' Mono sizes a ToolStripTextBox by the text it has when the strip is laid out: an empty box
-        ' would have no room to type in, and one filled later would not show its text.
+        ' Mono sizes a ToolStripTextBox by the text it has when the strip is laid out, and too
+        ' narrowly: each box keeps room to type in and widens to the text it is given.
         For Each casella In {GestPFToolStrip, MisurateToolStrip, EMPToolStrip}.SelectMany(Function(s) s.Items.OfType(Of ToolStripTextBox))
             casella.Control.MinimumSize = New Size(100, 0)
-            AddHandler casella.TextChanged, Sub(s, ev) CType(s, ToolStripItem).Owner.PerformLayout()
+            AddHandler casella.TextChanged, Sub(s, ev)
+                                                Dim box As ToolStripTextBox = s
+                                                box.Control.MinimumSize = New Size(Math.Max(100, TextRenderer.MeasureText(box.Text, box.Font).Width + 10), 0)
+                                                box.Owner.PerformLayout()
+                                            End Sub
         Next
     End Sub
 
