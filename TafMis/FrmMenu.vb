@@ -556,7 +556,7 @@ Partial Public Class FrmMenu
         Dim ScalaSimbolo As String = ""
         Dim DimQuota, DimNome As Single
         DimensioniDXF(If(CbBScala.SelectedIndex <> -1, CbBScala.SelectedIndex, If(TSCScalaDXF.SelectedIndex <> -1, TSCScalaDXF.SelectedIndex, CInt(Pref(11)))), ScalaSimbolo, DimQuota, DimNome)
-        Dim BasePF As String = String.Format("{0}\BasePF.dxf", Application.StartupPath)
+        Dim BasePF As String = dirProgramma & "\BasePF.dxf"
         If Not My.Computer.FileSystem.FileExists(BasePF) Then
             MessageBox.Show("Il file BasePF.dxf non è presente nella cartella " & BasePF & vbNewLine & "impossibile esportare il file in DXF", "Salva in DXF", MessageBoxButtons.OK)
             Exit Sub
